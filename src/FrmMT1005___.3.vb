@@ -18,13 +18,13 @@ Partial Public Class FrmMT1005_実績
         Dim i As Integer
 
         'ヘッダ部分の処理
-        For i = C_INT本年 To UBound(gudt項目Data)
+        For i = mFrmMT1005.C_本年見出し To UBound(gudt項目Data)
             ' Each entry is matched by its index against the C_INT constants, so the table order
             ' decides which labels an entry drives. An index with no matching Case is passed over.
             With gudt項目Data(i)
                 Select Case i
                     '---- 本年 ----
-                    Case C_INT本年
+                    Case mFrmMT1005.C_本年見出し
                         '項目表示
                         If .mintFlag = 1 Then
                             '位置設定
@@ -54,7 +54,7 @@ Partial Public Class FrmMT1005_実績
                             lbl本年買上額.BackColor = gColﾗﾍﾞﾙ背景色
                         End If
 
-                    Case C_INT前年
+                    Case mFrmMT1005.C_前年見出し
                         ' If this flag is not 1, the 前年 labels stay where the designer placed
                         ' them. The month rows still read their Left, so the last-year columns
                         ' follow that position.
@@ -82,7 +82,7 @@ Partial Public Class FrmMT1005_実績
                         End If
                     ' Each of C_INT月01 to C_INT月12 owns one row of four figures: this year's and
                     ' last year's counts and amounts for that month.
-                    Case C_INT月01
+                    Case mFrmMT1005.C_月01
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月01.Top = .mintPosY                             '実績月领域
@@ -123,7 +123,7 @@ Partial Public Class FrmMT1005_実績
                         End If
 
                     ' Same layout as month 01. Only the data colour differs.
-                    Case C_INT月02
+                    Case mFrmMT1005.C_月02
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月02.Top = .mintPosY                             '実績月领域
@@ -156,7 +156,7 @@ Partial Public Class FrmMT1005_実績
                         End If
 
                     ' Same layout as month 01, with the same data colour.
-                    Case C_INT月03
+                    Case mFrmMT1005.C_月03
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月03.Top = .mintPosY                             '実績月领域
@@ -188,7 +188,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Even month, so the data labels take gCol奇数行背景色.
-                    Case C_INT月04
+                    Case mFrmMT1005.C_月04
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月04.Top = .mintPosY                             '実績月领域
@@ -220,7 +220,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Odd month, so the data labels take gColﾃﾞｰﾀ背景色.
-                    Case C_INT月05
+                    Case mFrmMT1005.C_月05
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月05.Top = .mintPosY                             '実績月领域
@@ -252,7 +252,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Even month, so the data labels take gCol奇数行背景色.
-                    Case C_INT月06
+                    Case mFrmMT1005.C_月06
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月06.Top = .mintPosY                             '実績月领域
@@ -284,7 +284,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Odd month, so the data labels take gColﾃﾞｰﾀ背景色.
-                    Case C_INT月07
+                    Case mFrmMT1005.C_月07
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月07.Top = .mintPosY                             '実績月领域
@@ -316,7 +316,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Even month, so the data labels take gCol奇数行背景色.
-                    Case C_INT月08
+                    Case mFrmMT1005.C_月08
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月08.Top = .mintPosY                             '実績月领域
@@ -348,7 +348,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Odd month, so the data labels take gColﾃﾞｰﾀ背景色.
-                    Case C_INT月09
+                    Case mFrmMT1005.C_月09
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月09.Top = .mintPosY                             '実績月领域
@@ -380,7 +380,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Even month, so the data labels take gCol奇数行背景色.
-                    Case C_INT月10
+                    Case mFrmMT1005.C_月10
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月10.Top = .mintPosY                             '実績月领域
@@ -412,7 +412,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Odd month, so the data labels take gColﾃﾞｰﾀ背景色.
-                    Case C_INT月11
+                    Case mFrmMT1005.C_月11
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月11.Top = .mintPosY                             '実績月领域
@@ -444,7 +444,7 @@ Partial Public Class FrmMT1005_実績
 
                         End If
                     ' Even month, closing the stripe with gCol奇数行背景色.
-                    Case C_INT月12
+                    Case mFrmMT1005.C_月12
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl月12.Top = .mintPosY                             '実績月领域
@@ -477,7 +477,7 @@ Partial Public Class FrmMT1005_実績
                         End If
                     ' From here on, each entry drives a caption and its value label on one row.
                     ' The caption takes the label colour and the value takes the data colour.
-                    Case C_INT当月買上額
+                    Case mFrmMT1005.C_当月買上額
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl当月買上額.Top = .mintPosY
@@ -498,7 +498,7 @@ Partial Public Class FrmMT1005_実績
                             lbl当月買上額Value.BackColor = gColﾃﾞｰﾀ背景色
                         End If
 
-                    Case C_INT当月点数
+                    Case mFrmMT1005.C_当月点数
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl当月点数.Top = .mintPosY
@@ -515,7 +515,7 @@ Partial Public Class FrmMT1005_実績
                             '背景色
                             lbl当月点数Value.BackColor = gColﾃﾞｰﾀ背景色
                         End If
-                    Case C_INT当期買上額
+                    Case mFrmMT1005.C_当期買上額
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl当期買上額.Top = .mintPosY
@@ -532,7 +532,7 @@ Partial Public Class FrmMT1005_実績
                             '背景色
                             lbl当期買上額Value.BackColor = gColﾃﾞｰﾀ背景色
                         End If
-                    Case C_INT当期点数
+                    Case mFrmMT1005.C_当期点数
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl当期点数.Top = .mintPosY
@@ -548,7 +548,7 @@ Partial Public Class FrmMT1005_実績
                             '背景色
                             lbl当期点数Value.BackColor = gColﾃﾞｰﾀ背景色
                         End If
-                    Case C_INT累計買上額
+                    Case mFrmMT1005.C_累計買上額
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl累計買上額.Top = .mintPosY
@@ -564,7 +564,7 @@ Partial Public Class FrmMT1005_実績
                             '背景色
                             lbl累計買上額Value.BackColor = gColﾃﾞｰﾀ背景色
                         End If
-                    Case C_INT累計点数
+                    Case mFrmMT1005.C_累計点数
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl累計点数.Top = .mintPosY
@@ -583,7 +583,7 @@ Partial Public Class FrmMT1005_実績
 
                     ' This heading gets no BackColor and has no value label, so it keeps the
                     ' colour set in the designer.
-                    Case C_INT最終日データ
+                    Case mFrmMT1005.C_最終日Data
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl最終日データ.Top = .mintPosY
@@ -592,7 +592,7 @@ Partial Public Class FrmMT1005_実績
                             '表示
                             lbl最終日データ.Visible = True
                         End If
-                    Case C_INT最終買上日
+                    Case mFrmMT1005.C_最終買上日
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl最終買上日.Top = .mintPosY
@@ -609,7 +609,7 @@ Partial Public Class FrmMT1005_実績
                             '背景色
                             lbl最終買上日Value.BackColor = gColﾃﾞｰﾀ背景色
                         End If
-                    Case C_INT最終買上額
+                    Case mFrmMT1005.C_最終買上額
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl最終買上額.Top = .mintPosY
@@ -626,7 +626,7 @@ Partial Public Class FrmMT1005_実績
                             lbl最終買上額Value.BackColor = gColﾃﾞｰﾀ背景色
                         End If
                     ' A heading like 最終日データ: position and visibility only, designer colour kept.
-                    Case C_INT売掛情報
+                    Case mFrmMT1005.C_売掛情報
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl売掛情報.Top = .mintPosY
@@ -634,7 +634,7 @@ Partial Public Class FrmMT1005_実績
                             '表示
                             lbl売掛情報.Visible = True
                         End If
-                    Case C_INT売掛残高
+                    Case mFrmMT1005.C_売掛残高
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl売掛残高.Top = .mintPosY
@@ -651,7 +651,7 @@ Partial Public Class FrmMT1005_実績
                             '背景色
                             lbl売掛残高Value.BackColor = gColﾃﾞｰﾀ背景色
                         End If
-                    Case C_INT過去ポイント
+                    Case mFrmMT1005.C_過去Point
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl過去ポイント.Top = .mintPosY
@@ -667,7 +667,7 @@ Partial Public Class FrmMT1005_実績
                             '背景色
                             lbl過去ポイントValue.BackColor = gColﾃﾞｰﾀ背景色
                         End If
-                    Case C_INT現在ポイント
+                    Case mFrmMT1005.C_現在Point
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl現在ポイント.Top = .mintPosY
@@ -683,7 +683,7 @@ Partial Public Class FrmMT1005_実績
                             '背景色
                             lbl現在ポイントValue.BackColor = gColﾃﾞｰﾀ背景色
                         End If
-                    Case C_INT累計ポイント
+                    Case mFrmMT1005.C_累計Point
                         If .mintFlag = 1 Then
                             '位置設定
                             lbl累計ポイント.Top = .mintPosY

@@ -153,7 +153,7 @@ Partial Public Class mFrmMT1005
         End If
 
         'キャンセル？
-        If gblnChk_Cancel = True Or txt顧客番号.WelvolorErrValue = True Then
+        If gblnChk_Cancel = True Or txt顧客番号.NnsErrValue = True Then
 
         ElseIf txt顧客番号.Text = Nothing Then
             '値が無い場合、[一覧from項目]に掛け合わす
@@ -187,7 +187,7 @@ Partial Public Class mFrmMT1005
         '一覧機能のfrom、to設定
         gblnFromTo = False
         'キャンセルかのフラグ設定
-        gblnChk_Cancel = txt顧客番号.WelvolorErrValue
+        gblnChk_Cancel = txt顧客番号.NnsErrValue
     End Sub
 
     ''********************************************************************************

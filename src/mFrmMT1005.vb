@@ -69,8 +69,6 @@ Partial Public Class mFrmMT1005
     Dim mstrXml画面定義_File As String
     Public mXml画面定義 As XmlData
     '検索件数用
-    Dim mdecRec_Cnt_M As Decimal
-    Dim mdecRec_Cnt_T As Decimal
     '*****変数
     Dim mTxtBox As NnsTextBox.NnsTextBox
     ''' <summary>
