@@ -3,10 +3,56 @@
 
 Namespace cls共通
 
-    ''' <summary>Modal password entry; mintPassWord holds what was typed.</summary>
+    ''' <summary>Modal password entry: Enter keeps the number typed in mintPassWord, Esc leaves 0.</summary>
     Public Class mFrmPassWord
         Inherits Form
         Public mintPassWord As Integer
+        Private WithEvents mtxtPassWord As New TextBox
+
+        Public Sub New()
+            Me.Text = "パスワード"
+            Me.ClientSize = New Size(240, 64)
+            Me.FormBorderStyle = FormBorderStyle.FixedDialog
+            Me.StartPosition = FormStartPosition.CenterScreen
+            Me.KeyPreview = True
+            Dim lbl As New Label With {.Text = "パスワードを入力してください。", .AutoSize = True, .Location = New Point(8, 8)}
+            mtxtPassWord.SetBounds(8, 32, 224, 24)
+            mtxtPassWord.UseSystemPasswordChar = True
+            Controls.Add(lbl)
+            Controls.Add(mtxtPassWord)
+        End Sub
+
+        ''' <summary>
+        ''' The one instance is shown again and again: it leaves the form that owned it this time, so
+        ''' that closing that form does not dispose it (Mono makes the active form the owner).
+        ''' </summary>
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim res As DialogResult = MyBase.ShowDialog()
+            Me.Owner = Nothing
+            Return res
+        End Function
+
+        Private Sub mFrmPassWord_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+            mintPassWord = 0
+            mtxtPassWord.Text = ""
+            mtxtPassWord.Focus()
+        End Sub
+
+        Private Sub mtxtPassWord_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles mtxtPassWord.KeyPress
+            If Not (Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar)) Then e.Handled = True
+        End Sub
+
+        Private Sub mFrmPassWord_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+            Select Case e.KeyCode
+                Case Keys.Enter
+                    e.Handled = True
+                    Integer.TryParse(mtxtPassWord.Text, mintPassWord)
+                    Me.DialogResult = DialogResult.OK
+                Case Keys.Escape
+                    mintPassWord = 0
+                    Me.DialogResult = DialogResult.Cancel
+            End Select
+        End Sub
     End Class
 
     ''' <summary>Date ranges: age in whole years, the closing month and the fiscal year holding a date.</summary>

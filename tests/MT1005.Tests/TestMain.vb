@@ -58,6 +58,50 @@ Public Module TestMain
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Runs the action on the first open form of type T as soon as it shows: the way a test answers
+    ''' a modal dialog that the code under test opens and waits on.
+    ''' </summary>
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                 If frm Is Nothing OrElse Not frm.Visible Then Exit Sub
+                                 tmr.Stop()
+                                 Pump()
+                                 action(frm)
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>Runs the action once, after the given time, on the form thread.</summary>
+    Public Sub After(ByVal intMs As Integer, ByVal action As Action)
+        Dim tmr As New Timer With {.Interval = intMs}
+        AddHandler tmr.Tick, Sub()
+                                 tmr.Stop()
+                                 action()
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>Raises a key press on a form (its KeyDown handlers run, as when the user types it).</summary>
+    Public Sub KeyDownOn(ByVal ctl As Control, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(ctl, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>Closes the next message box that shows.</summary>
+    Public Sub CloseMessageBox()
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name.Contains("MessageBox"))
+                                 If frm Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 frm.Close()
+                             End Sub
+        tmr.Start()
+    End Sub
+
     ''' <summary>Presses a function key on the main form's key bar.</summary>
     Public Sub PressKey(ByVal frm As mFrmMT1005, ByVal intKey As Integer)
         frm.CntFP.cntFkey_Down_Chk(intKey)
