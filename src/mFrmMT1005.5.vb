@@ -429,6 +429,9 @@ Partial Public Class mFrmMT1005
             ' validation.
             gblnChk_Cancel = True
             dgv履歴.Focus()
+            gFkey(5) = True
+            gFkey(6) = True
+            gFkey(7) = True
             If gintMeisai_Disp = 1 Then
                 gFkey(8) = True
             End If

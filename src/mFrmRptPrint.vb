@@ -6,6 +6,22 @@ Public Class mFrmRptPrint
     Inherits System.Windows.Forms.Form
 
     Private Sub mFrmRptPrint_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        Throw New NotImplementedException()
+        Dim rpt As New Rpt売上明細
+
+        rpt.Run()
+        ' プリンター名が空のときは既定のプリンター
+        If gstrPrinterNm <> "" Then rpt.Document.Printer.PrinterName = gstrPrinterNm
+
+        Select Case gintPrintType
+            Case 1 '印刷（確認有り）
+                rpt.Document.Print(True, False)
+            Case 2 '印刷（確認無）
+                rpt.Document.Print(False, False)
+            Case 3 'PDF出力
+                Dim pdf As New DataDynamics.ActiveReports.Export.Pdf.PdfExport
+                pdf.Export(rpt.Document, gobjCommDB.mstrCSV_Write_File_Name)
+        End Select
+
+        Me.Close()
     End Sub
 End Class
