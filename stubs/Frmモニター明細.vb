@@ -34,7 +34,61 @@ Namespace Frmモニター明細
         Public gintRowCoT As Integer
 
         Public Sub subPara_new()
-            Throw New NotImplementedException()
+            gPara基本 = New 基本項目(25) {}
+            gPara取得M = New 取得項目(60) {}
+            gPara取得T = New 取得項目(60) {}
         End Sub
+
+        ''' <summary>
+        ''' Each showing runs subQuery from the dialog's own message loop, as Shown would; Mono raises
+        ''' Shown only the first time a form is shown, and the caller shows this one again and again.
+        ''' </summary>
+        Private Sub mFrmモニター明細_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+            If Visible Then BeginInvoke(New MethodInvoker(AddressOf subQuery))
+        End Sub
+
+        ''' <summary>Reads the sales lines and the other transactions, then closes.</summary>
+        Private Sub subQuery()
+            gdtbOutTableM = fncQuery("SELECT S_DATE, TENPO, TANTO, KUBN, REGNO, DENP, GYO, JAN, NVL(BUMON, 0) AS BUMON, " &
+                "NVL(MAKER, 0) AS MAKER, NVL(HINBAN, '') AS HINBAN, NVL(COLONO, 0) AS COLONO, NVL(COLOR, '') AS COLOR, " &
+                "NVL(SIZENO, 0) AS SIZENO, NVL(SSIZE, '') AS SSIZE, NVL(KOSU, 0) AS KOSU, NVL(URKEIS, 0) AS URKEIS, " &
+                "NVL(NEBKS, 0) AS NEBKS FROM URIMEI")
+            gintRowCoM = gdtbOutTableM.Rows.Count
+            gdtbOutTableT = fncQuery("SELECT DKUBN, S_DATE, TENPO, TANTO, KUBN, REGNO, DENP, GYO, NVL(DATA1, 0) AS DATA1, " &
+                "NVL(DATA3, 0) AS DATA3, NVL(DATA4, 0) AS DATA4 FROM URITRN")
+            gintRowCoT = gdtbOutTableT.Rows.Count
+            Me.Close()
+        End Sub
+
+        ''' <summary>
+        ''' Adds the company and the ranges of gPara基本 1 (sale date), 3 (store) and 12 (customer) that
+        ''' have blnWhereFlag, ordered by those with an intOrderBy, lowest first.
+        ''' </summary>
+        Private Function fncQuery(ByVal strSelect As String) As DataTable
+            Dim strColumn() As String = {"", "S_DATE", "", "TENPO", "", "", "", "", "", "", "", "", "KYAKU"}
+            Dim lstOrder As New SortedList(Of Integer, String)
+            Dim dtb As New DataTable
+
+            Using cmd As New OracleCommand("", gcnnMate)
+                strSelect &= " WHERE KAISYA = :KAISYA"
+                cmd.Parameters.AddWithValue("KAISYA", CInt(gobjCommDB.Xml初期設定.Xml会社))
+                For Each intI As Integer In {1, 3, 12}
+                    With gPara基本(intI)
+                        If .blnWhereFlag Then
+                            strSelect &= " AND " & strColumn(intI) & " BETWEEN :F" & intI & " AND :T" & intI
+                            cmd.Parameters.AddWithValue("F" & intI, .lngFrom)
+                            cmd.Parameters.AddWithValue("T" & intI, .lngTo)
+                        End If
+                        If .intOrderBy > 0 Then lstOrder.Add(.intOrderBy * 100 + intI, strColumn(intI))
+                    End With
+                Next
+                If lstOrder.Count > 0 Then strSelect &= " ORDER BY " & String.Join(", ", lstOrder.Values)
+                cmd.CommandText = strSelect
+                Using rd = cmd.ExecuteReader()
+                    dtb.Load(rd)
+                End Using
+            End Using
+            Return dtb
+        End Function
     End Class
 End Namespace

@@ -22,8 +22,10 @@ Namespace cls共通
         Public mintStart年日付 As Integer
         Public mintEnd年日付 As Integer
 
+        ''' <summary>Whole years from mintStartDate to mintEndDate (yyyymmdd): 19800515 to 20260514 is 45.</summary>
         Public Function Fnc日付範囲取得() As Boolean
-            Throw New NotImplementedException()
+            mint年齢年 = (mintEndDate - mintStartDate) \ 10000
+            Return True
         End Function
 
         Public Function Fnc年月範囲取得() As Boolean
@@ -38,8 +40,36 @@ Namespace cls共通
         Public mlngOutJAN As Long
         Public mintErr_CD As Integer
 
+        ''' <summary>
+        ''' A 13-digit label is the label code (2 digits), the card number (10) and a JAN check digit;
+        ''' other numbers are card numbers as they are. False with mintErr_CD 1 to 4 on an error.
+        ''' </summary>
         Public Function Fnc顧客ラベル処理() As Boolean
-            Throw New NotImplementedException()
+            Dim strJAN As String = CStr(mlngInJAN)
+            Dim intSum As Integer
+
+            mintErr_CD = 0
+            mlngOutJAN = 0
+            If mlngInJAN <= 0 Then
+                mintErr_CD = 4
+            ElseIf mintKYAKU_Label_CD = 0 OrElse strJAN.Length < 13 Then
+                mlngOutJAN = mlngInJAN
+            ElseIf strJAN.Length > 13 Then
+                mintErr_CD = 1
+            ElseIf CInt(strJAN.Substring(0, 2)) <> mintKYAKU_Label_CD Then
+                mintErr_CD = 3
+            Else
+                ' Weights 1 and 3 from the left over the first twelve digits.
+                For i As Integer = 0 To 11
+                    intSum += CInt(strJAN.Substring(i, 1)) * If(i Mod 2 = 0, 1, 3)
+                Next
+                If (10 - intSum Mod 10) Mod 10 <> CInt(strJAN.Substring(12, 1)) Then
+                    mintErr_CD = 2
+                Else
+                    mlngOutJAN = CLng(strJAN.Substring(2, 10))
+                End If
+            End If
+            Return mintErr_CD = 0
         End Function
     End Class
 
