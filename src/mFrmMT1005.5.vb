@@ -255,8 +255,8 @@ Partial Public Class mFrmMT1005
             CntFP.mcntFPintF_FUNC(5) = False
             CntFP.mcntFPintF_FUNC(6) = False
             CntFP.mcntFPintF_FUNC(7) = False
-            CntFP.mcntFPintF_FUNC(8) = False
-            CntFP.mcntFPintF_FUNC(C_携帯番号) = False
+            gFkey(8) = False
+            gFkey(C_携帯番号) = False
 
 
             CntFP.cntsubFP_Disp(1)
@@ -288,19 +288,14 @@ Partial Public Class mFrmMT1005
                 drwDataRow!GYO = frmFrmモニタ.gdtbOutTableM.Rows(intRow)!GYO
                 drwDataRow!JAN = frmFrmモニタ.gdtbOutTableM.Rows(intRow)!JAN
                 ' JAN 0 means a department line, so its name comes from the department master by
-                ' BUMON. Any other code is looked up as a product, keyed by company, store and
-                ' code.
+                ' BUMON. Any other code is looked up as a product in its store, else in store 0.
                 If CLng(drwDataRow!JAN) = 0 Then
                     gobjBumon.mintKaisya = gintIni会社
                     gobjBumon.mintCd = CType(frmFrmモニタ.gdtbOutTableM.Rows(intRow)!BUMON, Integer)
                     gobjBumon.fncBumon_Check()
                     drwDataRow!NAME = gobjBumon.mstrBumon_Name
                 Else
-                    gobjSyohn.mintKaisya = gintIni会社
-                    gobjSyohn.mintTenpo = CInt(drwDataRow!TENPO)
-                    gobjSyohn.mlngCd = CLng(drwDataRow!JAN)
-                    gobjSyohn.fncSyohn_Check()
-                    drwDataRow!NAME = gobjSyohn.mstrSyohn_Name
+                    drwDataRow!NAME = FncJAN_NM_GET(CInt(drwDataRow!TENPO), CLng(drwDataRow!JAN))
                 End If
                 drwDataRow!KOSU = frmFrmモニタ.gdtbOutTableM.Rows(intRow)!KOSU
                 drwDataRow!URKEI = frmFrmモニタ.gdtbOutTableM.Rows(intRow)!URKEIS

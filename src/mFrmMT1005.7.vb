@@ -318,6 +318,9 @@ Partial Public Class mFrmMT1005
             lbl備考Value.Text = gobjKmf.mudtKMF(0).mstrMEMO.Trim '2003/06/20 Space
             ' Points use thousands separators, e.g. 12345 becomes "12,345".
             lblポイントValue.Text = VB.Format(gobjKmf.mudtKMF(0).mintPOINT, "#,##0")
+            ' The F-key at index C_携帯番号 is enabled only while a customer is loaded, unless the
+            ' history finds nothing. subFkey_Function applies the change.
+            gFkey(C_携帯番号) = True
 
             Call sub履歴情報取得()
 
@@ -326,9 +329,6 @@ Partial Public Class mFrmMT1005
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)
             dgv履歴.Focus()
-            ' The F-key at index C_携帯番号 is enabled only while a customer is loaded.
-            ' subFkey_Function applies the change.
-            gFkey(C_携帯番号) = True
 
             subFkey_Function()
 
