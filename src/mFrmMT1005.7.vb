@@ -180,6 +180,7 @@ Partial Public Class mFrmMT1005
                     ' itself is the item name, the code with a trailing space ("123 ") and message
                     ' text 2.
                     sub画面初期化()
+                    gblnERR_On = True
                 End If
             End If
         End If

@@ -119,7 +119,14 @@ Public Class CustomerTests
     Public Sub UnknownNumberClearsTheScreen_NoHistoryGivesMessage15AndKeysOff()
         Dim frm = StartMain()
         Try
-            subSearch(frm, 99)
+            ' Down (as the form's KeyDown does it) into the number box; F12 moves the focus away
+            ' first (here: to the grid), so the box is left before the key acts.
+            gblnChk_Cancel = True
+            frm.SelectNextControl(frm.txtカード番号, True, True, True, True)
+            frm.txt顧客番号.Text = "99"
+            frm.dgv履歴.Focus()
+            Pump()
+            PressKey(frm, 12)
             Assert.Equal("顧客番号99 は登録されていません。", frm.CntFP.mcntFPstrMsg)
             Assert.Equal("0", frm.txt顧客番号.Text)
             Assert.Equal("", frm.lbl顧客名Value.Text)
