@@ -27,7 +27,22 @@ Namespace cls共通
         End Function
 
         Public Function Fnc年月範囲取得() As Boolean
-            Throw New NotImplementedException()
+            ' 締め日（99 は月末、月に無い日も月末）: the last day of a closing month, month 0 or 13 allowed
+            Dim fnc締め = Function(intY As Integer, intM As Integer) As Date
+                              Dim dtm As Date = New Date(intY, 1, 1).AddMonths(intM - 1)
+                              Return dtm.AddDays(Math.Min(mint締日, Date.DaysInMonth(dtm.Year, dtm.Month)) - 1)
+                          End Function
+            Dim dtmDate As Date = Date.ParseExact(CStr(mintStartDate), "yyyyMMdd", Nothing)
+            ' 締め月: from the day after the previous closing to the closing on or after the date
+            Dim dtmEnd As Date = fnc締め(dtmDate.Year, dtmDate.Month)
+            If dtmDate > dtmEnd Then dtmEnd = fnc締め(dtmDate.Year, dtmDate.Month + 1)
+            mintStart月日付 = CInt(fnc締め(dtmEnd.Year, dtmEnd.Month - 1).AddDays(1).ToString("yyyyMMdd"))
+            mintEnd月日付 = CInt(dtmEnd.ToString("yyyyMMdd"))
+            ' 年度: the twelve closing months ending with the closing month of mint期首 (決算月)
+            Dim intYear As Integer = If(dtmEnd.Month > mint期首, dtmEnd.Year + 1, dtmEnd.Year)
+            mintStart年日付 = CInt(fnc締め(intYear - 1, mint期首).AddDays(1).ToString("yyyyMMdd"))
+            mintEnd年日付 = CInt(fnc締め(intYear, mint期首).ToString("yyyyMMdd"))
+            Return True
         End Function
     End Class
 
