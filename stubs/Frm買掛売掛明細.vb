@@ -39,8 +39,31 @@ Namespace Frm買掛売掛明細
         Public gintRowCo As Integer
         Public gudtOutTable_1 As DataTable
 
+        Public Sub New()
+            ShowInTaskbar = False
+        End Sub
+
+        ''' <summary>Resets every parameter to its default (nothing selected).</summary>
         Public Sub subPara_new()
-            Throw New NotImplementedException()
+            gPara基本 = New 基本項目(20) {}
+            gPara取得 = New 取得項目(50) {}
+            gPara明細 = New 明細項目(30) {}
+            gParaヒント = New ヒント項目(10) {}
+        End Sub
+
+        ''' <summary>
+        ''' The receivable balance on the date of (1) (without it, the latest): for each store (2) and
+        ''' customer (4) the balance of its last row on or before that date, summed; no row when none.
+        ''' </summary>
+        Private Sub mFrm買掛売掛明細_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+            Dim strDate As String = If(gPara基本(1).blnWhereFlag, " AND S_DATE <= :DATE_T", "")
+            Using cmd As New OracleCommand("SELECT SUM(KURI) AS TOT1_KURI FROM URIKAKE K WHERE KAISYA = :KAISYA AND S_DATE = " &
+                    "(SELECT MAX(S_DATE) FROM URIKAKE WHERE KAISYA = K.KAISYA AND TENPO = K.TENPO AND KYAKU = K.KYAKU" & strDate & ")", gcnnMate)
+                If strDate <> "" Then cmd.Parameters.AddWithValue("DATE_T", gPara基本(1).lngTo)
+                Frm集計合計.mFrm集計合計.subWhere(cmd, gPara基本, 2, "TENPO", 4, "KYAKU")
+                gudtOutTable_1 = Frm集計合計.mFrm集計合計.fncRead(cmd, gobjCommDB, gintRowCo)
+            End Using
+            BeginInvoke(New MethodInvoker(AddressOf Close))     ' posted: the modal loop ends on a message
         End Sub
     End Class
 End Namespace

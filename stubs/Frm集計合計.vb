@@ -38,8 +38,56 @@ Namespace Frm集計合計
         Public gintRowCo As Integer
         Public gudtOutTable_1 As DataTable
 
-        Public Sub subPara_new()
-            Throw New NotImplementedException()
+        Public Sub New()
+            ShowInTaskbar = False
         End Sub
+
+        ''' <summary>Resets every parameter to its default (nothing selected).</summary>
+        Public Sub subPara_new()
+            gPara基本 = New 基本項目(20) {}
+            gPara取得 = New 取得項目(50) {}
+            gPara明細 = New 明細項目(30) {}
+            gParaソート = New ソート項目(5) {}
+        End Sub
+
+        ''' <summary>
+        ''' Sums the sales lines (returns carry negative figures) of the selected sale dates (1),
+        ''' stores (3) and customers (12): one row when any line matches, else none.
+        ''' </summary>
+        Private Sub mFrm集計合計_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+            Dim strSql As String = "SELECT COUNT(DISTINCT (S_DATE, TENPO, REGNO, DENP)) AS URI_KSUU, SUM(URKEIS) AS TOT1_URKEI," &
+                " SUM(OTAX) AS TOT1_OTAX, SUM(ITAX) AS TOT1_ITAX, SUM(KOSU) AS TOT1_KOSU"
+            If gPara明細(17).blnGetFlag Then strSql &= ", SUM(APOINT) AS URI_P_APOINT"
+            If gPara明細(18).blnGetFlag Then strSql &= ", SUM(TPOINT) AS URI_P_TPOINT"
+            If gPara明細(19).blnGetFlag Then strSql &= ", SUM(KPOINT) AS URI_P_KPOINT"
+            Using cmd As New OracleCommand(strSql & " FROM URIMEI WHERE KAISYA = :KAISYA", gcnnMate)
+                subWhere(cmd, gPara基本, 1, "S_DATE", 3, "TENPO", 12, "KYAKU")
+                gudtOutTable_1 = fncRead(cmd, gobjCommDB, gintRowCo)
+            End Using
+            BeginInvoke(New MethodInvoker(AddressOf Close))     ' posted: the modal loop ends on a message
+        End Sub
+
+        ''' <summary>Adds " AND col BETWEEN" for each (entry, column) pair whose blnWhereFlag is on.</summary>
+        Friend Shared Sub subWhere(ByVal cmd As OracleCommand, ByVal udt基本 As Object, ByVal ParamArray objWhere() As Object)
+            For i As Integer = 0 To objWhere.Length - 2 Step 2
+                If udt基本(objWhere(i)).blnWhereFlag Then
+                    cmd.CommandText &= " AND " & objWhere(i + 1) & " BETWEEN :F" & objWhere(i) & " AND :T" & objWhere(i)
+                    cmd.Parameters.AddWithValue("F" & objWhere(i), udt基本(objWhere(i)).lngFrom)
+                    cmd.Parameters.AddWithValue("T" & objWhere(i), udt基本(objWhere(i)).lngTo)
+                End If
+            Next
+        End Sub
+
+        ''' <summary>Runs the query for the settings' company; the table and its row count.</summary>
+        Friend Shared Function fncRead(ByVal cmd As OracleCommand, ByVal objCommDB As clsCommDB.mclsCommDB, ByRef intRowCo As Integer) As DataTable
+            Dim dt As New DataTable
+            cmd.CommandText &= " HAVING COUNT(*) > 0"
+            cmd.Parameters.AddWithValue("KAISYA", CInt(objCommDB.Xml初期設定.Xml会社))
+            Using rd = cmd.ExecuteReader()
+                dt.Load(rd)
+            End Using
+            intRowCo = dt.Rows.Count
+            Return dt
+        End Function
     End Class
 End Namespace
