@@ -252,9 +252,9 @@ Partial Public Class mFrmMT1005
         '----------------
         If frmFrmモニタ.gintRowCoM + frmFrmモニタ.gintRowCoT <= 0 Then
 
-            CntFP.mcntFPintF_FUNC(5) = False
-            CntFP.mcntFPintF_FUNC(6) = False
-            CntFP.mcntFPintF_FUNC(7) = False
+            gFkey(5) = False
+            gFkey(6) = False
+            gFkey(7) = False
             gFkey(8) = False
             gFkey(C_携帯番号) = False
 

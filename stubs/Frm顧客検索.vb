@@ -31,14 +31,15 @@ Namespace Frm顧客検索
             Controls.Add(mdgv顧客)
         End Sub
 
-        Private Sub mFrm顧客検索_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        Private Sub mFrm顧客検索_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+            If Not Visible Then Exit Sub
             blnOutFlag = False
             lngKYAKU = 0
             If mobjCommDB.mcnnMate.State <> ConnectionState.Open Then
                 mobjCommDB.mstrPATH = Application.StartupPath
                 If Not (mobjCommDB.pfc共通開始(Nothing) AndAlso mobjCommDB.pfcDBOpen()) Then
                     MsgBox("データベースに接続できませんでした。")
-                    Me.DialogResult = DialogResult.Cancel
+                    Me.Close()
                     Exit Sub
                 End If
             End If
@@ -60,6 +61,7 @@ Namespace Frm顧客検索
                 End Using
             End If
             mdgv顧客.DataSource = dt
+            If dt.Rows.Count > 0 Then mdgv顧客.CurrentCell = mdgv顧客.Rows(0).Cells(0)
         End Sub
 
         Private Sub mFrm顧客検索_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
@@ -69,7 +71,7 @@ Namespace Frm顧客検索
                     subSelect()
                 Case Keys.Escape
                     blnOutFlag = False
-                    Me.DialogResult = DialogResult.Cancel
+                    Me.Close()
             End Select
         End Sub
 
@@ -85,7 +87,7 @@ Namespace Frm顧客検索
             If mdgv顧客.CurrentRow Is Nothing Then Exit Sub
             lngKYAKU = CLng(mdgv顧客.CurrentRow.Cells(0).Value)
             blnOutFlag = True
-            Me.DialogResult = DialogResult.OK
+            Me.Close()
         End Sub
     End Class
 End Namespace

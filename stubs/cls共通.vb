@@ -32,7 +32,8 @@ Namespace cls共通
             Return res
         End Function
 
-        Private Sub mFrmPassWord_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        Private Sub mFrmPassWord_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+            If Not Visible Then Exit Sub
             mintPassWord = 0
             mtxtPassWord.Text = ""
             mtxtPassWord.Focus()
@@ -47,10 +48,10 @@ Namespace cls共通
                 Case Keys.Enter
                     e.Handled = True
                     Integer.TryParse(mtxtPassWord.Text, mintPassWord)
-                    Me.DialogResult = DialogResult.OK
+                    Me.Close()
                 Case Keys.Escape
                     mintPassWord = 0
-                    Me.DialogResult = DialogResult.Cancel
+                    Me.Close()
             End Select
         End Sub
     End Class

@@ -1,36 +1,6 @@
 Imports MT1005
 
-''' <summary>Acts on a modal window the program shows (a MsgBox, a sub-screen) from the message loop.</summary>
-Friend Module ModalForms
-    Public Function OnModal(ByVal fncMatch As Func(Of Form, Boolean), ByVal subAct As Action(Of Form)) As Timer
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 For Each frm As Form In fncForms()
-                                     If fncMatch(frm) Then
-                                         tmr.Stop()
-                                         subAct(frm)
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-        Return tmr
-    End Function
-
-    ''' <summary>
-    ''' Every form that has a window. Mono keeps a message box out of Application.OpenForms, so the
-    ''' forms are found through its table of window handles.
-    ''' </summary>
-    Private Function fncForms() As List(Of Form)
-        Dim lst As New List(Of Form)
-        Dim fld = GetType(Form).Assembly.GetType("System.Windows.Forms.Hwnd").GetField("windows", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-        For Each objKey In New ArrayList(CType(fld.GetValue(Nothing), Hashtable).Keys)
-            Dim frm = TryCast(Control.FromHandle(CType(objKey, IntPtr)), Form)
-            If frm IsNot Nothing AndAlso Not lst.Contains(frm) Then lst.Add(frm)
-        Next
-        Return lst
-    End Function
-
+Friend Module CustomerSearch
     ''' <summary>Looks up customer intCd with F12 over the last year.</summary>
     Public Sub subSearch(ByVal frm As mFrmMT1005, ByVal intCd As Integer)
         frm.txt期間From.Text = Format(Today.AddYears(-1), "yyyy/MM/dd")

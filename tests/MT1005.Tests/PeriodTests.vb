@@ -16,6 +16,7 @@ Public Class PeriodTests
                     KeyDownOn(frmMC, Keys.Enter)
                 End Sub)
             frm.txt期間From.Text = "2026/01/15"
+            gblnChk_Cancel = True    ' moved there by the arrow keys, past the card box's check
             frm.txt期間From.Focus()
             Pump()
             GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
@@ -35,6 +36,7 @@ Public Class PeriodTests
         Try
             frm.txt期間From.Text = "2026/12/10"
             frm.txt期間To.Text = "2026/12/01"
+            gblnChk_Cancel = True    ' moved there by the arrow keys, past the card box's check
             frm.txt期間To.Focus()
             Pump()
             frm.txt顧客番号.Focus()

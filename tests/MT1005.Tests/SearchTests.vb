@@ -17,8 +17,10 @@ Public Class SearchTests
                     frmList.dgvBody.Rows(lstCards.IndexOf(1000000002)).Selected = True
                     frmList.CntFP86.cntFkey_Down_Chk(12)
                 End Sub)
+            frm.txt期間From.Text = Format(Today.AddYears(-1), "yyyy/MM/dd")
             frm.txtフリガナ.Text = "ﾔﾏ"
-            PressKey(frm, 9)
+            KeyDownOn(frm, Keys.F9)
+            Pump()
             Assert.Equal({1000000001L, 1000000011L, 1000000002L}, lstCards)
             Assert.Equal("2", frm.txt顧客番号.Text)
             Assert.Equal("1000000002", frm.txtカード番号.Text)
@@ -35,17 +37,20 @@ Public Class SearchTests
     Public Sub KanaList_NoMatchAndEmptyKana(ByVal strKana As String, ByVal intRows As Integer)
         Dim frm = StartMain()
         Try
-            Dim intListed As Integer = -1
-            If intRows = 0 Then CloseMessageBox()
-            WhenShown(Of frm顧客リスト)(
-                Sub(frmList)
-                    intListed = frmList.dgvBody.Rows.Count
-                    frmList.CntFP86.cntFkey_Down_Chk(1)
-                End Sub)
+            Dim intListed As Integer = 0
+            If intRows = 0 Then
+                CloseMessageBox()
+            Else
+                WhenShown(Of frm顧客リスト)(
+                    Sub(frmList)
+                        intListed = frmList.dgvBody.Rows.Count
+                        frmList.CntFP86.cntFkey_Down_Chk(1)
+                    End Sub)
+            End If
             frm.txtフリガナ.Text = strKana
             frm.btnカナ検索.PerformClick()
             Pump()
-            Assert.Equal(If(intRows = 0, -1, intRows), intListed)
+            Assert.Equal(intRows, intListed)
             Assert.Equal("0", frm.txt顧客番号.Text)
             Assert.Empty(Application.OpenForms.OfType(Of frm顧客リスト)())
         Finally
@@ -64,6 +69,7 @@ Public Class SearchTests
                     Pump()
                     KeyDownOn(frmSearch, Keys.Enter)
                 End Sub)
+            frm.txt期間From.Text = Format(Today.AddYears(-1), "yyyy/MM/dd")
             PressKey(frm, 11)
             Pump(500)
             Assert.Equal("1000000002", frm.txtカード番号.Text)

@@ -58,20 +58,42 @@ Public Module TestMain
         Loop
     End Sub
 
-    ''' <summary>
-    ''' Runs the action on the first open form of type T as soon as it shows: the way a test answers
-    ''' a modal dialog that the code under test opens and waits on.
-    ''' </summary>
-    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+    ''' <summary>Acts on a modal window the program shows (a MsgBox, a sub-screen) from the message loop.</summary>
+    Public Function OnModal(ByVal fncMatch As Func(Of Form, Boolean), ByVal subAct As Action(Of Form)) As Timer
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
-                                 Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                 If frm Is Nothing OrElse Not frm.Visible Then Exit Sub
-                                 tmr.Stop()
-                                 Pump()
-                                 action(frm)
+                                 For Each frm As Form In fncForms()
+                                     If fncMatch(frm) Then
+                                         tmr.Stop()
+                                         subAct(frm)
+                                         Exit For
+                                     End If
+                                 Next
                              End Sub
         tmr.Start()
+        Return tmr
+    End Function
+
+    ''' <summary>
+    ''' Every form that has a window. Mono keeps a message box out of Application.OpenForms, so the
+    ''' forms are found through its table of window handles.
+    ''' </summary>
+    Private Function fncForms() As List(Of Form)
+        Dim lst As New List(Of Form)
+        Dim fld = GetType(Form).Assembly.GetType("System.Windows.Forms.Hwnd").GetField("windows", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        For Each objKey In New ArrayList(CType(fld.GetValue(Nothing), Hashtable).Keys)
+            Dim frm = TryCast(Control.FromHandle(CType(objKey, IntPtr)), Form)
+            If frm IsNot Nothing AndAlso Not lst.Contains(frm) Then lst.Add(frm)
+        Next
+        Return lst
+    End Function
+
+    ''' <summary>Runs the action on the form of type T as soon as it shows.</summary>
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+        OnModal(Function(f) TypeOf f Is T AndAlso f.Visible, Sub(f)
+                                                                  Pump()
+                                                                  action(CType(f, T))
+                                                              End Sub)
     End Sub
 
     ''' <summary>Runs the action once, after the given time, on the form thread.</summary>
@@ -92,14 +114,7 @@ Public Module TestMain
 
     ''' <summary>Closes the next message box that shows.</summary>
     Public Sub CloseMessageBox()
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim frm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name.Contains("MessageBox"))
-                                 If frm Is Nothing Then Exit Sub
-                                 tmr.Stop()
-                                 frm.Close()
-                             End Sub
-        tmr.Start()
+        OnModal(Function(f) f.GetType().Name.Contains("MessageBox"), Sub(f) f.Close())
     End Sub
 
     ''' <summary>Presses a function key on the main form's key bar.</summary>
