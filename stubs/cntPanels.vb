@@ -28,9 +28,8 @@ Namespace cntFkeyPanel
 
         Public Sub New()
             Me.Size = New Size(1015, 100)
-            mlblMsg.SetBounds(4, 2, 700, 22)
+            Me.AutoScaleMode = AutoScaleMode.None
             mlblMsg.ForeColor = Color.Red
-            mpbr.SetBounds(710, 4, 296, 18)
             Controls.Add(mlblMsg)
             Controls.Add(mpbr)
             For i As Integer = 1 To 12
@@ -47,6 +46,8 @@ Namespace cntFkeyPanel
 
         Private Sub subLayout()
             Dim intW As Integer = Math.Max(1, (Width - 8) \ 12)
+            mlblMsg.SetBounds(4, 2, Math.Max(1, Width - 312), 22)
+            mpbr.SetBounds(Math.Max(0, Width - 304), 4, 296, 18)
             For i As Integer = 1 To 12
                 mlblKey(i).SetBounds(4 + (i - 1) * intW, 28, intW - 2, 18)
                 mbtnKey(i).SetBounds(4 + (i - 1) * intW, 48, intW - 2, Math.Max(20, Height - 52))
