@@ -17,7 +17,8 @@ Public Class mFrmMCalender
         mclMCalender1.MaxSelectionCount = 1
         mclMCalender1.Location = New Point(0, 0)
         Me.Controls.Add(mclMCalender1)
-        Me.ClientSize = mclMCalender1.Size
+        Me.AutoSize = True
+        Me.AutoSizeMode = AutoSizeMode.GrowAndShrink
     End Sub
 
     Private Sub subDate_Select()

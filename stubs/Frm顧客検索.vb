@@ -19,7 +19,7 @@ Namespace Frm顧客検索
         Public Sub New()
             Me.Text = "顧客検索"
             Me.ClientSize = New Size(560, 360)
-            Me.StartPosition = FormStartPosition.CenterParent
+            Me.StartPosition = FormStartPosition.CenterScreen
             Me.KeyPreview = True
             mtxt検索.SetBounds(8, 8, 544, 24)
             mdgv顧客.SetBounds(8, 40, 544, 312)
