@@ -15,7 +15,7 @@ Public Class SettingsTests
                 Sub(frmPW)
                     Dim frm設定 = Application.OpenForms.OfType(Of FrmMT1005_設定)().First()
                     frmPW.Controls.OfType(Of TextBox)().First().Text = strPassWord
-                    CloseMessageBox()
+                    If Not blnOpen Then CloseMessageBox()
                     After(600, Sub()
                                    blnOpenAfterPassword = frm設定.Visible AndAlso Not frm設定.IsDisposed
                                    If blnOpenAfterPassword Then frm設定.CntFP.cntFkey_Down_Chk(1)
