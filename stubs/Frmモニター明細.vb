@@ -69,21 +69,13 @@ Namespace Frmモニター明細
             Dim lstOrder As New SortedList(Of Integer, String)
             Dim dtb As New DataTable
 
-            Using cmd As New OracleCommand("", gcnnMate)
-                strSelect &= " WHERE KAISYA = :KAISYA"
+            Using cmd As New OracleCommand(strSelect & " WHERE KAISYA = :KAISYA", gcnnMate)
                 cmd.Parameters.AddWithValue("KAISYA", CInt(gobjCommDB.Xml初期設定.Xml会社))
+                Frm集計合計.mFrm集計合計.subWhere(cmd, gPara基本, 1, strColumn(1), 3, strColumn(3), 12, strColumn(12))
                 For Each intI As Integer In {1, 3, 12}
-                    With gPara基本(intI)
-                        If .blnWhereFlag Then
-                            strSelect &= " AND " & strColumn(intI) & " BETWEEN :F" & intI & " AND :T" & intI
-                            cmd.Parameters.AddWithValue("F" & intI, .lngFrom)
-                            cmd.Parameters.AddWithValue("T" & intI, .lngTo)
-                        End If
-                        If .intOrderBy > 0 Then lstOrder.Add(.intOrderBy * 100 + intI, strColumn(intI))
-                    End With
+                    If gPara基本(intI).intOrderBy > 0 Then lstOrder.Add(gPara基本(intI).intOrderBy * 100 + intI, strColumn(intI))
                 Next
-                If lstOrder.Count > 0 Then strSelect &= " ORDER BY " & String.Join(", ", lstOrder.Values)
-                cmd.CommandText = strSelect
+                If lstOrder.Count > 0 Then cmd.CommandText &= " ORDER BY " & String.Join(", ", lstOrder.Values)
                 Using rd = cmd.ExecuteReader()
                     dtb.Load(rd)
                 End Using
