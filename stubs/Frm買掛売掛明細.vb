@@ -6,31 +6,16 @@ Namespace Frm買掛売掛明細
     Public Class mFrm買掛売掛明細
         Inherits Form
 
-        Public Structure 基本項目
-            Public blnWhereFlag As Boolean
-            Public lngFrom As Long
-            Public lngTo As Long
-            Public intGroup As Integer
-        End Structure
-
-        Public Structure 取得項目
-            Public blnGetFlag As Boolean
-            Public intTotal41 As Integer
-        End Structure
-
-        Public Structure 明細項目
-            Public blnGetFlag As Boolean
-        End Structure
-
         Public Structure ヒント項目
             Public strHinto As String
         End Structure
 
         Public gcnnMate As OracleConnection
         Public gobjCommDB As clsCommDB.mclsCommDB
-        Public gPara基本(20) As 基本項目
-        Public gPara取得(50) As 取得項目
-        Public gPara明細(30) As 明細項目
+        ' The parameters are those of Frm集計合計, which reads them the same way.
+        Public gPara基本(20) As Frm集計合計.mFrm集計合計.基本項目
+        Public gPara取得(50) As Frm集計合計.mFrm集計合計.取得項目
+        Public gPara明細(30) As Frm集計合計.mFrm集計合計.明細項目
         Public gParaヒント(10) As ヒント項目
         Public gintDataTableNo As Integer
         Public gintBaraType As Integer
@@ -45,9 +30,9 @@ Namespace Frm買掛売掛明細
 
         ''' <summary>Resets every parameter to its default (nothing selected).</summary>
         Public Sub subPara_new()
-            gPara基本 = New 基本項目(20) {}
-            gPara取得 = New 取得項目(50) {}
-            gPara明細 = New 明細項目(30) {}
+            gPara基本 = New Frm集計合計.mFrm集計合計.基本項目(20) {}
+            gPara取得 = New Frm集計合計.mFrm集計合計.取得項目(50) {}
+            gPara明細 = New Frm集計合計.mFrm集計合計.明細項目(30) {}
             gParaヒント = New ヒント項目(10) {}
         End Sub
 

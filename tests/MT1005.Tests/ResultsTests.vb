@@ -122,8 +122,8 @@ Public Class ResultsTests
             Dim fnc残高 = Function(intDays As Integer)
                              With gFrm買掛売掛明細
                                  .subPara_new()
-                                 .gPara基本(1) = New Frm買掛売掛明細.mFrm買掛売掛明細.基本項目 With {.blnWhereFlag = True, .lngTo = CInt(dtm.AddDays(-intDays).ToString("yyyyMMdd"))}
-                                 .gPara基本(4) = New Frm買掛売掛明細.mFrm買掛売掛明細.基本項目 With {.blnWhereFlag = True, .lngFrom = 1, .lngTo = 1}
+                                 .gPara基本(1) = New Frm集計合計.mFrm集計合計.基本項目 With {.blnWhereFlag = True, .lngTo = CInt(dtm.AddDays(-intDays).ToString("yyyyMMdd"))}
+                                 .gPara基本(4) = New Frm集計合計.mFrm集計合計.基本項目 With {.blnWhereFlag = True, .lngFrom = 1, .lngTo = 1}
                                  .ShowDialog()
                                  Return If(.gintRowCo = 0, "none", CStr(.gudtOutTable_1.Rows(0)("TOT1_KURI")))
                              End With
