@@ -112,7 +112,7 @@ Namespace cls共通
 
             mintErr_CD = 0
             mlngOutJAN = 0
-            If mlngInJAN <= 0 Then
+            If mlngInJAN < 0 Then
                 mintErr_CD = 4
             ElseIf mintKYAKU_Label_CD = 0 OrElse strJAN.Length < 13 Then
                 mlngOutJAN = mlngInJAN

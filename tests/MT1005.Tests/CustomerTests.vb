@@ -73,7 +73,8 @@ Public Class CustomerTests
     End Sub
 
     <Theory>
-    <InlineData(0L, 20, 4, 0L)>
+    <InlineData(0L, 20, 0, 0L)>
+    <InlineData(-1L, 20, 4, 0L)>
     <InlineData(12345678901234L, 20, 1, 0L)>
     <InlineData(3010000000013L, 20, 3, 0L)>
     <InlineData(1000000001L, 20, 0, 1000000001L)>
