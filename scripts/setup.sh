@@ -4,7 +4,7 @@
 # with its sample data. Run as root from the checkout.
 set -euo pipefail
 cd "$(dirname "$0")/.."
-PKGS="mono-devel xvfb xauth fonts-ipafont-gothic postgresql cups printer-driver-cups-pdf poppler-utils"
+PKGS="mono-devel xvfb xauth openbox fonts-ipafont-gothic postgresql cups printer-driver-cups-pdf poppler-utils"
 if ! dpkg -s $PKGS >/dev/null 2>&1; then
     apt-get update -qq
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $PKGS >/dev/null

@@ -40,6 +40,18 @@ Namespace Frmモニター明細
         End Sub
 
         ''' <summary>
+        ''' As on Windows, the control that had the focus has it back when ShowDialog returns (Mono
+        ''' gives it back later, when the window is activated again), so its LostFocus runs when the
+        ''' caller then moves the focus on.
+        ''' </summary>
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim frmActive As Form = Form.ActiveForm
+            Dim res As DialogResult = MyBase.ShowDialog()
+            If frmActive IsNot Nothing AndAlso frmActive.ActiveControl IsNot Nothing Then frmActive.ActiveControl.Focus()
+            Return res
+        End Function
+
+        ''' <summary>
         ''' Each showing runs subQuery from the dialog's own message loop, as Shown would; Mono raises
         ''' Shown only the first time a form is shown, and the caller shows this one again and again.
         ''' </summary>

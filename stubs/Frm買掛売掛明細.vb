@@ -36,11 +36,16 @@ Namespace Frm買掛売掛明細
             gParaヒント = New ヒント項目(10) {}
         End Sub
 
+        ''' <summary>Each showing runs subQuery from the dialog's own message loop, as Frmモニター明細 does.</summary>
+        Private Sub mFrm買掛売掛明細_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+            If Visible Then BeginInvoke(New MethodInvoker(AddressOf subQuery))
+        End Sub
+
         ''' <summary>
         ''' The receivable balance on the date of (1) (without it, the latest): for each store (2) and
         ''' customer (4) the balance of its last row on or before that date, summed; no row when none.
         ''' </summary>
-        Private Sub mFrm買掛売掛明細_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        Private Sub subQuery()
             Dim strDate As String = If(gPara基本(1).blnWhereFlag, " AND S_DATE <= :DATE_T", "")
             Using cmd As New OracleCommand("SELECT SUM(KURI) AS TOT1_KURI FROM URIKAKE K WHERE KAISYA = :KAISYA AND S_DATE = " &
                     "(SELECT MAX(S_DATE) FROM URIKAKE WHERE KAISYA = K.KAISYA AND TENPO = K.TENPO AND KYAKU = K.KYAKU" & strDate & ")", gcnnMate)
@@ -48,7 +53,7 @@ Namespace Frm買掛売掛明細
                 Frm集計合計.mFrm集計合計.subWhere(cmd, gPara基本, 2, "TENPO", 4, "KYAKU")
                 gudtOutTable_1 = Frm集計合計.mFrm集計合計.fncRead(cmd, gobjCommDB, gintRowCo)
             End Using
-            BeginInvoke(New MethodInvoker(AddressOf Close))     ' posted: the modal loop ends on a message
+            DialogResult = DialogResult.OK     ' ends the modal loop; Close is refused while the calling screen is the active modal form
         End Sub
     End Class
 End Namespace

@@ -50,11 +50,16 @@ Namespace Frm集計合計
             gParaソート = New ソート項目(5) {}
         End Sub
 
+        ''' <summary>Each showing runs subQuery from the dialog's own message loop, as Frmモニター明細 does.</summary>
+        Private Sub mFrm集計合計_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+            If Visible Then BeginInvoke(New MethodInvoker(AddressOf subQuery))
+        End Sub
+
         ''' <summary>
         ''' Sums the sales lines (returns carry negative figures) of the selected sale dates (1),
         ''' stores (3) and customers (12): one row when any line matches, else none.
         ''' </summary>
-        Private Sub mFrm集計合計_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        Private Sub subQuery()
             Dim strSql As String = "SELECT COUNT(DISTINCT (S_DATE, TENPO, REGNO, DENP)) AS URI_KSUU, SUM(URKEIS) AS TOT1_URKEI," &
                 " SUM(OTAX) AS TOT1_OTAX, SUM(ITAX) AS TOT1_ITAX, SUM(KOSU) AS TOT1_KOSU"
             If gPara明細(17).blnGetFlag Then strSql &= ", SUM(APOINT) AS URI_P_APOINT"
@@ -64,7 +69,7 @@ Namespace Frm集計合計
                 subWhere(cmd, gPara基本, 1, "S_DATE", 3, "TENPO", 12, "KYAKU")
                 gudtOutTable_1 = fncRead(cmd, gobjCommDB, gintRowCo)
             End Using
-            BeginInvoke(New MethodInvoker(AddressOf Close))     ' posted: the modal loop ends on a message
+            DialogResult = DialogResult.OK     ' ends the modal loop; Close is refused while the calling screen is the active modal form
         End Sub
 
         ''' <summary>Adds " AND col BETWEEN" for each (entry, column) pair whose blnWhereFlag is on.</summary>

@@ -58,19 +58,27 @@ Public Class SearchTests
         End Try
     End Sub
 
-    ''' <summary>F11: the customer search's choice goes into the card box and the customer loads by card.</summary>
+    ''' <summary>
+    ''' F11: the customer search's choice goes into the card box and the customer loads by card, also
+    ''' after a customer was loaded by Enter in the number box (its history query takes the focus).
+    ''' </summary>
     <Fact>
     Public Sub F11_CustomerSearch_ChosenCardLoadsCustomer()
         Dim frm = StartMain()
         Try
+            frm.txt期間From.Text = Format(Today.AddYears(-1), "yyyy/MM/dd")
+            frm.txt顧客番号.Focus()
+            frm.txt顧客番号.Text = "1"
+            KeyDownOn(frm.txt顧客番号, Keys.Enter)
+            Pump()
+            Assert.Equal("山田 太郎", frm.lbl顧客名Value.Text)
             WhenShown(Of Frm顧客検索.mFrm顧客検索)(
                 Sub(frmSearch)
                     frmSearch.Controls.OfType(Of TextBox)().First().Text = "山本"
                     Pump()
                     KeyDownOn(frmSearch, Keys.Enter)
                 End Sub)
-            frm.txt期間From.Text = Format(Today.AddYears(-1), "yyyy/MM/dd")
-            PressKey(frm, 11)
+            KeyDownOn(frm, Keys.F11)
             Pump(500)
             Assert.Equal("1000000002", frm.txtカード番号.Text)
             Assert.Equal("2", frm.txt顧客番号.Text)
