@@ -261,6 +261,7 @@ Partial Public Class mFrmMT1005
                 Case 12
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl郵便番号.Text = gudt項目Data(intIndex).mstrName
+                        lbl郵便番号.BackColor = gColﾗﾍﾞﾙ背景色
                         lbl郵便番号.Top = gudt項目Data(intIndex).mintPosY
                         lbl郵便番号Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl郵便番号.Left = gudt項目Data(intIndex).mintPosX

@@ -260,7 +260,7 @@ Public Class Rpt売上明細
 
         'タイトル
         Me.Fields("KYAKUCD").Value = Format(glngKyaku, "#0")
-        Me.Fields("KYAKUNM").Value = gstrKyakuNm.Trim
+        Me.Fields("KYAKUNM").Value = Trim(gstrKyakuNm)
 
 
         'プログレスバー最大値セット

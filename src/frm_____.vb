@@ -172,10 +172,14 @@ Public Class frm顧客リスト
             DBTable.Load(rd, LoadOption.OverwriteChanges)
 
         Catch ex As System.Exception
-            ' The error and the SQL are logged and the handler returns with no message. The grid
-            ' stays empty and the form stays open, and 顧客コード reads 0 once it is closed with F1.
+            ' The error and the SQL are logged and the error is shown. The grid stays empty and
+            ' the form stays open, and 顧客コード reads 0 once it is closed with F1.
             gobjCommDB.psbログ出力ERR(gstrPGMID, strSql, Nothing)
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "警告")
             Exit Sub
+        Finally
+            If rd IsNot Nothing Then rd.Close()
+            cm.Dispose()
         End Try
 
         ' With no matching customer the form closes as soon as it appears, and 顧客コード stays 0.
@@ -372,6 +376,7 @@ Public Class frm顧客リスト
 
     Private Sub dgvBody_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvBody.DoubleClick
         Dim iRow As Integer
+        If dgvBody.SelectedRows.Count <= 0 Then Exit Sub
         iRow = dgvBody.SelectedRows.Item(0).Index
 
         'ＫＥＹ情報

@@ -48,6 +48,7 @@ Partial Public Class mFrmMT1005
             ' caller. mXml画面定義 must already exist, because subXML_NoFile sets its properties.
             subXML_NoFile()
             subXml_to_項目Data()
+            sub画面項目セット処理()
         End If
     End Sub
 

@@ -180,7 +180,7 @@ Partial Public Class mFrmMT1005
         ElseIf e = C_携帯番号 Then '＊＊＊＊＊ ポイント実績 ＊＊＊＊＊
             ' The point history opens only for a customer number above zero. It is given today's
             ' system date and the last sale date and points of the first customer record.
-            If CLng(CType(txt顧客番号, TextBox).Text) > 0 Then
+            If Val(CType(txt顧客番号, TextBox).Text) > 0 Then
                 Dim frm生年選択 As New FrmMT1005_実績
                 frm生年選択.表示位置 = Me
                 frm生年選択.基準日 = gobjCommDB.mintSYSDATE

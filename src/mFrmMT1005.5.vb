@@ -386,8 +386,7 @@ Partial Public Class mFrmMT1005
             End With
 
 
-            ' intCol is passed ByRef and advances once per field, whether or not that field adds a
-            ' column.
+            ' intCol is passed ByRef and advances once per field that adds a column.
             intCol = 0
             sub項目追加(intCol, C_Field01, dblZoom)
             sub項目追加(intCol, C_Field02, dblZoom)
@@ -459,7 +458,7 @@ Partial Public Class mFrmMT1005
         ' left, otherwise centre. mintHome picks the number format.
         Dim dgv追加 As New Windows.Forms.DataGridViewTextBoxColumn
 
-        ' A disabled field adds no column, but the caller's position still advances.
+        ' A disabled field adds no column and leaves the caller's position where it is.
         If gudt項目Data(intFieldNumber).mintFlag = 1 Then
 
             With gudt項目Data(intFieldNumber)
@@ -505,9 +504,8 @@ Partial Public Class mFrmMT1005
                 dgv追加 = Nothing
             End With
 
+            intCol = intCol + 1
         End If
-
-        intCol = intCol + 1
 
     End Sub
 

@@ -246,8 +246,8 @@ Partial Public Class mFrmMT1005
                 gobjKmf.fnc顧客_get2()
             End If
 
-            txtフリガナ.Text = gobjKmf.mudtKMF(0).mstrKANA.Trim '2003/06/20 Space
-            lbl顧客名Value.Text = gobjKmf.mudtKMF(0).mstrNM.Trim '2003/06/20 Space
+            txtフリガナ.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrKANA) '2003/06/20 Space
+            lbl顧客名Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrNM) '2003/06/20 Space
             gstrKyakuNm = gobjKmf.mudtKMF(0).mstrNM
             ' Dates are yyyymmdd integers, e.g. 19850312 becomes "1985/03/12".
             lbl生年月日Value.Text = VB.Format(gobjKmf.mudtKMF(0).mintTYMD, "0000/00/00")
@@ -256,9 +256,9 @@ Partial Public Class mFrmMT1005
             gobj日付管理.mintEndDate = gobjCommDB.mintSYSDATE
             gobj日付管理.Fnc日付範囲取得()
             lbl年齢Value.Text = VB.Format(gobj日付管理.mint年齢年, "#0") & Space(1) & "歳"
-            lbl電話番号Value.Text = gobjKmf.mudtKMF(0).mstrTEL.Trim '2003/06/20 Space
-            lbl携帯番号Value.Text = gobjKmf.mudtKMF(0).mstrKEITAI.Trim '2003/06/20 Space
-            lbl郵便番号Value.Text = gobjKmf.mudtKMF(0).mstrZIPCD.Trim '2003/06/20 Space
+            lbl電話番号Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrTEL) '2003/06/20 Space
+            lbl携帯番号Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrKEITAI) '2003/06/20 Space
+            lbl郵便番号Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrZIPCD) '2003/06/20 Space
             ' 1 is female, 2 is male, and any other value shows "？".
             If gobjKmf.mudtKMF(0).mintSEX = 1 Then
                 lbl性別Value.Text = "女"
@@ -268,11 +268,11 @@ Partial Public Class mFrmMT1005
                 lbl性別Value.Text = "？"
             End If
 
-            lbl住所1Value.Text = gobjKmf.mudtKMF(0).mstrADDR1.Trim '2004/04/15
-            lbl住所2Value.Text = gobjKmf.mudtKMF(0).mstrADDR2.Trim '2004/04/15
-            lbl住所3Value.Text = gobjKmf.mudtKMF(0).mstrADDR3.Trim '2004/04/15
+            lbl住所1Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrADDR1) '2004/04/15
+            lbl住所2Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrADDR2) '2004/04/15
+            lbl住所3Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrADDR3) '2004/04/15
 
-            lblメールValue.Text = gobjKmf.mudtKMF(0).mstrMAIL.Trim '2003/06/20 Space
+            lblメールValue.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrMAIL) '2003/06/20 Space
             lbl入会日付Value.Text = VB.Format(gobjKmf.mudtKMF(0).mintNYUKAI, "0000/00/00")
             lbl加入店舗Value.Text = fncGetTenpoNm(gobjKmf.mudtKMF(0).mintTENPO)
 
@@ -316,7 +316,7 @@ Partial Public Class mFrmMT1005
             lbl自由区分4Value.Text = FncSname_Nm_Get1(94, gobjKmf.mudtKMF(0).mintSKUBN4)
             lbl自由区分5Value.Text = FncSname_Nm_Get1(95, gobjKmf.mudtKMF(0).mintSKUBN5)
             lbl自由区分6Value.Text = FncSname_Nm_Get1(96, gobjKmf.mudtKMF(0).mintSKUBN6)
-            lbl備考Value.Text = gobjKmf.mudtKMF(0).mstrMEMO.Trim '2003/06/20 Space
+            lbl備考Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrMEMO) '2003/06/20 Space
             ' Points use thousands separators, e.g. 12345 becomes "12,345".
             lblポイントValue.Text = VB.Format(gobjKmf.mudtKMF(0).mintPOINT, "#,##0")
             ' The F-key at index C_携帯番号 is enabled only while a customer is loaded, unless the

@@ -293,6 +293,7 @@ Partial Public Class mFrmMT1005
         ' A customer code of 0 means nothing was chosen in the list. Focus moves on without
         ' loading a customer.
         If lng顧客コード = 0 Then
+            frmR.Dispose()
             frmR = Nothing
             gblnChk_Cancel = True
             SelectNextControl(ActiveControl, True, True, True, True)
@@ -303,6 +304,7 @@ Partial Public Class mFrmMT1005
         txtカード番号.Text = Format(lngカードコード, "#0")
         txtフリガナ.Text = frmR.カナ名
 
+        frmR.Dispose()
         frmR = Nothing
         sub顧客情報取得(False)
 

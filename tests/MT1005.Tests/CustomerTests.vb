@@ -50,6 +50,34 @@ Public Class CustomerTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Items switched off in the screen definition: a history column off leaves no gap before the
+    ''' next one; with the customer number off, F12 fetches no customer and shows the empty record,
+    ''' which also prints (here to a PDF).
+    ''' </summary>
+    <Fact>
+    Public Sub DefinitionItemsOff_HistoryColumnOff_CustomerNumberOffShowsAndPrintsEmptyRecord()
+        Dim frm = StartMain()
+        Try
+            gudt項目Data(39).mintFlag = 0                   ' Field02 店舗
+            subSearch(frm, 1)
+            Assert.False(frm.dgv履歴.Columns.Contains("店舗"))
+            Assert.Equal(1, frm.dgv履歴.Columns("担当").Index)
+
+            gudt項目Data(1).mintFlag = 0                    ' 顧客番号
+            subSearch(frm, 2)
+            Assert.Equal("", frm.lbl顧客名Value.Text)
+            Assert.Equal("", frm.lbl備考Value.Text)
+            gobjCommDB.mstrCSV_Write_File_Name = IO.Path.Combine(IO.Path.GetTempPath(), "MT1005_ItemsOff.pdf")
+            IO.File.Delete(gobjCommDB.mstrCSV_Write_File_Name)
+            gintPrintType = 3
+            Call New mFrmRptPrint().ShowDialog()
+            Assert.True(IO.File.Exists(gobjCommDB.mstrCSV_Write_File_Name))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LeavingCardBox_WrongCheckDigitIsError2_RightLabelLoadsThatCard()
         Dim frm = StartMain()

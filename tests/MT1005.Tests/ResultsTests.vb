@@ -77,6 +77,12 @@ Public Class ResultsTests
                 Assert.Equal("1,250", .lbl累計ポイントValue.Text)
                 Assert.True(bln表示)
             End With
+
+            ' Enter on an emptied number box sets the cancel flag, so F10 finds the box still empty.
+            frm.txt顧客番号.Text = ""
+            KeyDownOn(frm.txt顧客番号, Keys.Enter)
+            PressKey(frm, 10)
+            Assert.Empty(Application.OpenForms.OfType(Of FrmMT1005_実績)())
         Finally
             frm.Close()
         End Try

@@ -3,7 +3,10 @@ Imports MT1005
 <Collection("MainForm")>
 Public Class SearchTests
 
-    ''' <summary>F9 lists every card of the customers whose kana starts with the text; F12 loads the chosen one.</summary>
+    ''' <summary>
+    ''' F9 lists every card of the customers whose kana starts with the text; a double-click with no
+    ''' row selected does nothing; F12 loads the chosen one.
+    ''' </summary>
     <Fact>
     Public Sub F9_KanaList_ChosenCustomerLoads()
         Dim frm = StartMain()
@@ -14,6 +17,10 @@ Public Class SearchTests
                     For Each row As DataGridViewRow In frmList.dgvBody.Rows
                         lstCards.Add(CLng(row.Cells(1).Value))
                     Next
+                    frmList.dgvBody.ClearSelection()
+                    GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                        Invoke(frmList.dgvBody, {EventArgs.Empty})
+                    Assert.True(frmList.Visible)
                     frmList.dgvBody.Rows(lstCards.IndexOf(1000000002)).Selected = True
                     frmList.CntFP86.cntFkey_Down_Chk(12)
                 End Sub)
