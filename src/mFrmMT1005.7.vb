@@ -226,7 +226,7 @@ Partial Public Class mFrmMT1005
         'データ取得（顧客）
         gobjKmf.mudtKMF = New clsKMF.mclsKMF.Data(0) {}
         gobjKmf.mudtKMF(0).mintKAISYA = gintIni会社
-        gobjKmf.mudtKMF(0).mlngCD = CLng(txt顧客番号.Text)
+        gobjKmf.mudtKMF(0).mlngCD = CLng(Val(txt顧客番号.Text))
 
         ' The code is kept before the fetch so the not-found message can show the number that was
         ' entered.

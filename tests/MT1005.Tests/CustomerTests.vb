@@ -129,6 +129,11 @@ Public Class CustomerTests
             Assert.Equal("顧客番号99 は登録されていません。", frm.CntFP.mcntFPstrMsg)
             Assert.Equal("0", frm.txt顧客番号.Text)
             Assert.Equal("", frm.lbl顧客名Value.Text)
+            ' Enter on an emptied box sets the cancel flag, so F12 finds it empty: number 0.
+            frm.txt顧客番号.Text = ""
+            KeyDownOn(frm.txt顧客番号, Keys.Enter)
+            PressKey(frm, 12)
+            Assert.Equal("顧客番号0 は登録されていません。", frm.CntFP.mcntFPstrMsg)
 
             subSearch(frm, 1)
             Assert.True(frm.CntFP.mcntFPintF_FUNC(8))
