@@ -62,7 +62,7 @@ Partial Public Class FrmMT1005_実績
     End Sub
     Private Sub CntFP86_cntFkey_Down(ByVal e As Integer) Handles CntFP86.cntFkey_Down
         ' Only F1, labelled 終了 below, closes the form; other function keys do nothing here.
-        If e = 1 Then
+        If e = F戻る Then
             Me.Close()
         End If
         e = 0
@@ -88,11 +88,11 @@ Partial Public Class FrmMT1005_実績
         Me.CntFP86.mcntFP_Init()
 
         Me.CntFP86.mcntFPintF_FUNC(0) = True                         'ＳＴ
-        Me.CntFP86.mcntFPintF_FUNC(1) = True      'Ｆ1
-        Me.CntFP86.mcntFPstrL_NAME(1) = "F1"      '終了
-        Me.CntFP86.mcntFPstrB_NAME(1) = "終了" '終了
-        Me.CntFP86.mcntFPcolBColor(1) = Color.LightCoral '終了
-        Me.CntFP86.mcntFPcolFColor(1) = Color.Black '終了
+        Me.CntFP86.mcntFPintF_FUNC(F戻る) = True      'Ｆ1
+        Me.CntFP86.mcntFPstrL_NAME(F戻る) = "F1"      '終了
+        Me.CntFP86.mcntFPstrB_NAME(F戻る) = "終了" '終了
+        Me.CntFP86.mcntFPcolBColor(F戻る) = Color.LightCoral '終了
+        Me.CntFP86.mcntFPcolFColor(F戻る) = Color.Black '終了
         CntFP86.cntsubFP_Disp(1)
         Call sub実績項目定義()
         Call sub実績初期化()

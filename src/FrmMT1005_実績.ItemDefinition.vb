@@ -13,13 +13,13 @@ Partial Public Class FrmMT1005_実績
         ' Lays out the sales-history screen from the layout table gudt項目Data. An entry whose
         ' mintFlag is 1 moves its labels to mintPosX and mintPosY, shows them and sets their
         ' colours. Any other flag leaves those labels exactly as they were, so nothing is hidden
-        ' here. Entries below C_INT本年 are never read. gudt項目Data must be filled before this runs,
+        ' here. Entries below C_本年見出し are never read. gudt項目Data must be filled before this runs,
         ' because UBound fails on an array that is Nothing.
         Dim i As Integer
 
         'ヘッダ部分の処理
         For i = mFrmMT1005.C_本年見出し To UBound(gudt項目Data)
-            ' Each entry is matched by its index against the C_INT constants, so the table order
+            ' Each entry is matched by its index against the mFrmMT1005 constants, so the table order
             ' decides which labels an entry drives. An index with no matching Case is passed over.
             With gudt項目Data(i)
                 Select Case i
@@ -80,7 +80,7 @@ Partial Public Class FrmMT1005_実績
                             lbl前年来店数.BackColor = gColﾗﾍﾞﾙ背景色
                             lbl前年買上額.BackColor = gColﾗﾍﾞﾙ背景色
                         End If
-                    ' Each of C_INT月01 to C_INT月12 owns one row of four figures: this year's and
+                    ' Each of C_月01 to C_月12 owns one row of four figures: this year's and
                     ' last year's counts and amounts for that month.
                     Case mFrmMT1005.C_月01
                         If .mintFlag = 1 Then
@@ -98,7 +98,7 @@ Partial Public Class FrmMT1005_実績
                             lbl月01.Left = .mintPosX
                             ' These four columns take their Left from the year header labels, not
                             ' from this row's mintPosX, so the header cases must already have run.
-                            ' The loop climbs by index, so C_INT本年 and C_INT前年 must be lower than
+                            ' The loop climbs by index, so C_本年見出し and C_前年見出し must be lower than
                             ' the month indexes, or the months follow whatever Left the header
                             ' labels held at that moment.
                             lbl本年月01来店数.Left = lbl本年来店数.Left

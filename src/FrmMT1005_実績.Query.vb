@@ -19,7 +19,7 @@ Partial Public Class FrmMT1005_実績
 	Private Sub sub実績初期化()
 		Dim w_IntDate As Integer
 		Dim w_dateEnd As Date
-		Dim lngmonth As Integer
+		Dim intMonth As Integer
 
 		With gobj日付管理
 			.mint週開始 = gintIni週開始曜日					'//開始曜日:IniFileより取得
@@ -35,11 +35,11 @@ Partial Public Class FrmMT1005_実績
 			' intDate. The integer is formatted, e.g. 20250331 becomes "2025/03/31", and that
 			' string is converted to a Date.
 			w_dateEnd = Format(.mintEnd年日付, "0000/00/00")
-			' The index lngmonth + 12 maps -11..0 to 1..12, so 実績日付(1) is the oldest month and
+			' The index intMonth + 12 maps -11..0 to 1..12, so 実績日付(1) is the oldest month and
 			' 実績日付(12) the last one.
-			For lngmonth = -11 To 0
+			For intMonth = -11 To 0
 				'//本年同月間
-				w_IntDate = Format(w_dateEnd.AddMonths(lngmonth), "yyyyMMdd")
+				w_IntDate = Format(w_dateEnd.AddMonths(intMonth), "yyyyMMdd")
 				' Start and end are set to the same day so that gobj日付管理 returns the whole month
 				' period around it. AddMonths clamps the day, e.g. 03/31 minus one month gives
 				' 02/28 or 02/29.
@@ -47,20 +47,20 @@ Partial Public Class FrmMT1005_実績
 				.mintEndDate = w_IntDate
 				.Fnc日付範囲取得()
 				.Fnc年月範囲取得()
-				実績日付(lngmonth + 12).intSDate = .mintStart月日付
-				実績日付(lngmonth + 12).intEDate = .mintEnd月日付
+				実績日付(intMonth + 12).intSDate = .mintStart月日付
+				実績日付(intMonth + 12).intEDate = .mintEnd月日付
 
 				'//前年同月間
-				w_IntDate = Format(w_dateEnd.AddMonths(lngmonth - 12), "yyyyMMdd")
+				w_IntDate = Format(w_dateEnd.AddMonths(intMonth - 12), "yyyyMMdd")
 				.mintStartDate = w_IntDate
 				.mintEndDate = w_IntDate
 				.Fnc日付範囲取得()
 				.Fnc年月範囲取得()
-				実績日付(lngmonth + 12).intSDate_Z = .mintStart月日付
-				実績日付(lngmonth + 12).intEDate_Z = .mintEnd月日付
+				実績日付(intMonth + 12).intSDate_Z = .mintStart月日付
+				実績日付(intMonth + 12).intEDate_Z = .mintEnd月日付
 
 				'//見出表示用月作成
-				Select Case lngmonth
+				Select Case intMonth
 					Case -11
 						' Val drops the leading zero, e.g. "03" gives "3 月".
 						lbl月01.Text = Val(Format(w_dateEnd.AddMonths(-11), "MM")) & Space(1) & "月"
@@ -186,7 +186,7 @@ Partial Public Class FrmMT1005_実績
 	Private Sub sub実績取得()
 		Dim w_URI_KSUU As Decimal
 		Dim w_URI_KEI As Decimal
-		Dim lngmonth As Integer
+		Dim intMonth As Integer
 
 
 		' The progress maximum of 20 matches the last step set below: 2–13 for the months, then
@@ -208,17 +208,17 @@ Partial Public Class FrmMT1005_実績
 		With gFrm集計合計
 
 			'// 年間を取得
-			For lngmonth = 1 To 12
+			For intMonth = 1 To 12
 
-				CntFP86.mcntFPintPbar(1) = lngmonth + 1
+				CntFP86.mcntFPintPbar(1) = intMonth + 1
 				CntFP86.cntsubFP_Disp(6)
 
 				'// 当年
 				Call sub集計合計_共通項目作成()
 				' The dates must be set after sub集計合計_共通項目作成, because that routine resets them to
 				' 0.
-				.gPara基本(1).lngFrom = 実績日付(lngmonth).intSDate
-				.gPara基本(1).lngTo = 実績日付(lngmonth).intEDate
+				.gPara基本(1).lngFrom = 実績日付(intMonth).intSDate
+				.gPara基本(1).lngTo = 実績日付(intMonth).intEDate
 				' The minimized modal dialog runs the query and returns. The results are read from
 				' gudtOutTable_1 row 0.
 				.ShowDialog()
@@ -232,7 +232,7 @@ Partial Public Class FrmMT1005_実績
 								CDec(.gudtOutTable_1.Rows(0).Item("TOT1_OTAX")) + _
 								CDec(.gudtOutTable_1.Rows(0).Item("TOT1_ITAX"))
 
-					Select Case lngmonth
+					Select Case intMonth
 						Case 1
 							lbl本年月01来店数.Text = Format(w_URI_KSUU, "#,##0")
 							lbl本年月01買上額.Text = Format(w_URI_KEI, "#,##0")
@@ -276,8 +276,8 @@ Partial Public Class FrmMT1005_実績
 				'// 前年
 				Call sub集計合計_共通項目作成()
 
-				.gPara基本(1).lngFrom = 実績日付(lngmonth).intSDate_Z
-				.gPara基本(1).lngTo = 実績日付(lngmonth).intEDate_Z
+				.gPara基本(1).lngFrom = 実績日付(intMonth).intSDate_Z
+				.gPara基本(1).lngTo = 実績日付(intMonth).intEDate_Z
 				.ShowDialog()
 				If .gintRowCo > 0 Then
 					'// 来店数/買上額　作成
@@ -287,7 +287,7 @@ Partial Public Class FrmMT1005_実績
 									CDec(.gudtOutTable_1.Rows(0).Item("TOT1_OTAX")) + _
 									CDec(.gudtOutTable_1.Rows(0).Item("TOT1_ITAX"))
 
-					Select Case lngmonth
+					Select Case intMonth
 						Case 1
 							lbl前年月01来店数.Text = Format(w_URI_KSUU, "#,##0")
 							lbl前年月01買上額.Text = Format(w_URI_KEI, "#,##0")
@@ -328,7 +328,7 @@ Partial Public Class FrmMT1005_実績
 
 				End If
 
-			Next lngmonth
+			Next intMonth
 
 		End With
 

@@ -84,8 +84,6 @@ Public Class FrmMT1005_明細
     '     * 備考     : なし
     '===============================================================================
     Private Sub FrmMT1005_明細_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Dim strSort As String = "SDATE desc , TENPO, TANTO, KUBN, REGNO, DENP, GYO, JAN"
-
         'Fキー初期設定
         CntFP863.mcntFP_Init()
 
@@ -151,13 +149,13 @@ Public Class FrmMT1005_明細
     End Sub
 
     '===============================================================================
-    '     * 処理概要 : cntFP86_cntFkey_Down
-    '     * 関数名   : cntFP86_cntFkey_Down
+    '     * 処理概要 : CntFP863_cntFkey_Down
+    '     * 関数名   : CntFP863_cntFkey_Down
     '     * 引数     : SENDER SENDER, e KEY EVENT
     '     * 戻り値   : なし
     '     * 備考     : Fキーパネル　フォーカスイベントFromの左下に表示
     '===============================================================================
-    Private Sub CntFP86_cntFkey_Down(ByVal e As Integer) Handles CntFP863.cntFkey_Down
+    Private Sub CntFP863_cntFkey_Down(ByVal e As Integer) Handles CntFP863.cntFkey_Down
         ' Only F戻る is handled. Every other function key does nothing on this screen.
         Select Case e
             Case F戻る
@@ -184,7 +182,7 @@ Public Class FrmMT1005_明細
         'dtbMeisaiは既に顧客単位だから　同一顧客グループで考える
 
         '最大レコードは（顧客の）　全レコード分
-        Dim I1 As Integer = dtbMeisai.Rows.Count - 1
+        Dim intMaxRow As Integer = dtbMeisai.Rows.Count - 1
 
         Dim dtr As DataRow
         Dim i As Integer
@@ -202,8 +200,8 @@ Public Class FrmMT1005_明細
         ' データtableをクリア
         dtbMain.Clear()
 
-        ' With zero source rows, I1 is -1 and the loop body never runs.
-        For i = 0 To I1
+        ' With zero source rows, intMaxRow is -1 and the loop body never runs.
+        For i = 0 To intMaxRow
 
             ' データtable行格納初期化 
             dtr = dtbMeisai.Rows(i)

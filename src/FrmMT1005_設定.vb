@@ -17,7 +17,7 @@ Public Class FrmMT1005_設定
     Private Fkey(24) As Boolean
 
 
-    Private Sub FrmMT1003_設定_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmMT1005_設定_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         '初期処理
         CntHP.mcntHP_Init()
@@ -74,7 +74,7 @@ Public Class FrmMT1005_設定
 
     End Sub
 
-    Private Sub FrmMT1003_設定_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmMT1005_設定_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'ファンクション　キー==================================
         If e.KeyCode >= System.Windows.Forms.Keys.F1 And e.KeyCode <= System.Windows.Forms.Keys.F12 Then
             ' Keys.F1 is 112, so subtracting 111 gives 1 for F1 up to 12 for F12. Only F1–F12

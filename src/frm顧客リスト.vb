@@ -388,7 +388,7 @@ Public Class frm顧客リスト
         Me.Close()
     End Sub
 
-    Private Sub FrmMt1005_詳細_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm顧客リスト_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Dim pRow As Integer
         Dim pCol As Integer
@@ -430,7 +430,7 @@ Public Class frm顧客リスト
     ''' </summary>
     Private Sub dgvBody_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvBody.KeyDown
         'dgv上でイベントをキャッチ
-        FrmMt1005_詳細_KeyDown(sender, e)
+        frm顧客リスト_KeyDown(sender, e)
 
     End Sub
 #End Region
