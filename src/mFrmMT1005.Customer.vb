@@ -310,18 +310,18 @@ Partial Public Class mFrmMT1005
             End If
 
             ' Free categories 1 to 6 use name-table keys 91 to 96 in order.
-            lbl自由区分1Value.Text = FncSname_Nm_Get1(C_担当者変更, gobjKmf.mudtKMF(0).mintSKUBN1)
-            lbl自由区分2Value.Text = FncSname_Nm_Get1(92, gobjKmf.mudtKMF(0).mintSKUBN2)
-            lbl自由区分3Value.Text = FncSname_Nm_Get1(93, gobjKmf.mudtKMF(0).mintSKUBN3)
-            lbl自由区分4Value.Text = FncSname_Nm_Get1(94, gobjKmf.mudtKMF(0).mintSKUBN4)
-            lbl自由区分5Value.Text = FncSname_Nm_Get1(95, gobjKmf.mudtKMF(0).mintSKUBN5)
-            lbl自由区分6Value.Text = FncSname_Nm_Get1(96, gobjKmf.mudtKMF(0).mintSKUBN6)
+            lbl自由区分1Value.Text = FncSname_Nm_Get1(C_SUB_自由区分1, gobjKmf.mudtKMF(0).mintSKUBN1)
+            lbl自由区分2Value.Text = FncSname_Nm_Get1(C_SUB_自由区分2, gobjKmf.mudtKMF(0).mintSKUBN2)
+            lbl自由区分3Value.Text = FncSname_Nm_Get1(C_SUB_自由区分3, gobjKmf.mudtKMF(0).mintSKUBN3)
+            lbl自由区分4Value.Text = FncSname_Nm_Get1(C_SUB_自由区分4, gobjKmf.mudtKMF(0).mintSKUBN4)
+            lbl自由区分5Value.Text = FncSname_Nm_Get1(C_SUB_自由区分5, gobjKmf.mudtKMF(0).mintSKUBN5)
+            lbl自由区分6Value.Text = FncSname_Nm_Get1(C_SUB_自由区分6, gobjKmf.mudtKMF(0).mintSKUBN6)
             lbl備考Value.Text = VB.Trim(gobjKmf.mudtKMF(0).mstrMEMO) '2003/06/20 Space
             ' Points use thousands separators, e.g. 12345 becomes "12,345".
             lblポイントValue.Text = VB.Format(gobjKmf.mudtKMF(0).mintPOINT, "#,##0")
-            ' The F-key at index C_携帯番号 is enabled only while a customer is loaded, unless the
+            ' Function key 10 (実績) is enabled only while a customer is loaded, unless the
             ' history finds nothing. subFkey_Function applies the change.
-            gFkey(C_携帯番号) = True
+            gFkey(10) = True
 
             Call sub履歴情報取得()
 
@@ -335,7 +335,7 @@ Partial Public Class mFrmMT1005
 
         Else
 
-            gFkey(C_携帯番号) = False
+            gFkey(10) = False
 
             subFkey_Function()
 
@@ -374,24 +374,24 @@ Partial Public Class mFrmMT1005
             ' the lookup fails, the panel redisplays its previous text.
             Select Case lngStatus
                 Case 0
-                    If .FncGET_MSG(C_自由区分1, C_自由区分1) = True Then
+                    If .FncGET_MSG(29, 29) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                     CntFP.cntsubFP_Disp(5)
 
                 Case 1
-                    If .FncGET_MSG(C_担当者, C_担当者) = True Then
+                    If .FncGET_MSG(21, 21) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                     CntFP.cntsubFP_Disp(5)
                 Case 2
-                    If .FncGET_MSG(C_締日, C_締日) = True Then
+                    If .FncGET_MSG(23, 23) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                     CntFP.cntsubFP_Disp(5)
 
                 Case Else
-                    If .FncGET_MSG(C_加入店舗, C_加入店舗) = True Then
+                    If .FncGET_MSG(20, 20) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                     CntFP.cntsubFP_Disp(5)

@@ -51,7 +51,7 @@ Partial Public Class mFrmMT1005
 
             Else
                 With gobjCommDB 'エラーの表示
-                    If .FncGET_MSG(C_加入店舗, C_加入店舗) = True Then
+                    If .FncGET_MSG(20, 20) = True Then
                         MsgBox(.mstrMsg_1, 0, Nothing)
                     End If
                 End With
@@ -121,7 +121,7 @@ Partial Public Class mFrmMT1005
             gblnChk_Cancel = True
             subHome_Key_Down(0)
 
-        ElseIf e = C_住所 Then '＊＊＊＊＊ 取得 ＊＊＊＊＊
+        ElseIf e = 11 Then '＊＊＊＊＊ 取得 ＊＊＊＊＊
             subHome_Key_Down(Me.ActiveControl.Tag)
 
         ElseIf e = 9 Then '９：カナ検索 ********************************************************
@@ -177,7 +177,7 @@ Partial Public Class mFrmMT1005
         ElseIf e = 8 Then '８：詳細表示 ********************************************************
             Call Sub明細表示()
 
-        ElseIf e = C_携帯番号 Then '＊＊＊＊＊ ポイント実績 ＊＊＊＊＊
+        ElseIf e = 10 Then '＊＊＊＊＊ ポイント実績 ＊＊＊＊＊
             ' The point history opens only for a customer number above zero. It is given today's
             ' system date and the last sale date and points of the first customer record.
             If Val(CType(txt顧客番号, TextBox).Text) > 0 Then
@@ -196,7 +196,7 @@ Partial Public Class mFrmMT1005
                 frm生年選択.ShowDialog()
                 frm生年選択 = Nothing
             End If
-        ElseIf e = C_住所 Then '＊＊＊＊＊ 顧客検索 ＊＊＊＊＊
+        ElseIf e = 11 Then '＊＊＊＊＊ 顧客検索 ＊＊＊＊＊
 
             With gFrm顧客検索
                 .ShowDialog()
@@ -550,7 +550,7 @@ Partial Public Class mFrmMT1005
                         If gobjTanto.mintPassWord = gobjPassWord.mintPassWord Then
                             subTantoOk(lngCd)
                         Else
-                            gobjCommDB.FncGET_MSG(C_自由区分4, 0)
+                            gobjCommDB.FncGET_MSG(32, 0)
                             MsgBox(gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, Nothing)
                             gblnERR_On = True
                             ' On a failed check, control goes back to the home action for tag 0.

@@ -43,7 +43,7 @@ Partial Public Class mFrmMT1005
 
         ' The status message is shown and repainted before the fetch, because the work below runs
         ' on the UI thread.
-        If objDB.FncGET_MSG(C_買物履歴, C_買物履歴) = True Then
+        If objDB.FncGET_MSG(37, 37) = True Then
             CntFP.mcntFPstrMsg = objDB.mstrMsg_1
         End If
         CntFP.cntsubFP_Disp(5)
@@ -68,7 +68,7 @@ Partial Public Class mFrmMT1005
 
         '切替区分
         frmFrmモニタ.gintBaraType = 0
-        frmFrmモニタ.gintTABLE = C_自由区分6
+        frmFrmモニタ.gintTABLE = 34
         frmFrmモニタ.gblnGeT明細 = True
         frmFrmモニタ.gblnGet合計 = True
         frmFrmモニタ.gblnFrmDisp = False
@@ -124,57 +124,57 @@ Partial Public Class mFrmMT1005
         gPara取得M(7).blnGetFlag = True
         gPara取得M(8).blnGetFlag = True
         gPara取得M(9).blnGetFlag = True
-        gPara取得M(C_携帯番号).blnGetFlag = True
-        gPara取得M(C_住所).blnGetFlag = True
+        gPara取得M(10).blnGetFlag = True
+        gPara取得M(11).blnGetFlag = True
         gPara取得M(12).blnGetFlag = False
         gPara取得M(13).blnGetFlag = True
-        gPara取得M(C_住所1).blnGetFlag = False
-        gPara取得M(C_住所2).blnGetFlag = True
+        gPara取得M(14).blnGetFlag = False
+        gPara取得M(15).blnGetFlag = True
         gPara取得M(16).blnGetFlag = True
         gPara取得M(17).blnGetFlag = False
-        gPara取得M(C_グループ2).blnGetFlag = True
-        gPara取得M(C_入会日付).blnGetFlag = False
-        gPara取得M(C_加入店舗).blnGetFlag = False
-        gPara取得M(C_担当者).blnGetFlag = False
-        gPara取得M(C_売掛).blnGetFlag = False
-        gPara取得M(C_締日).blnGetFlag = True
-        gPara取得M(C_履歴).blnGetFlag = False
-        gPara取得M(C_結婚).blnGetFlag = False
-        gPara取得M(C_職業).blnGetFlag = False
-        gPara取得M(C_ランク).blnGetFlag = False
-        gPara取得M(C_DM発行).blnGetFlag = False
-        gPara取得M(C_自由区分1).blnGetFlag = False
-        gPara取得M(C_自由区分2).blnGetFlag = False
-        gPara取得M(C_自由区分3).blnGetFlag = False
-        gPara取得M(C_自由区分4).blnGetFlag = False
-        gPara取得M(C_自由区分5).blnGetFlag = False
-        gPara取得M(C_自由区分6).blnGetFlag = True
-        gPara取得M(C_グループ3).blnGetFlag = True
-        gPara取得M(C_備考).blnGetFlag = False
-        gPara取得M(C_買物履歴).blnGetFlag = False
-        gPara取得M(C_Field01).blnGetFlag = True
-        gPara取得M(C_Field02).blnGetFlag = False
-        gPara取得M(C_Field03).blnGetFlag = False
-        gPara取得M(C_Field04).blnGetFlag = False
-        gPara取得M(C_Field05).blnGetFlag = False
-        gPara取得M(C_Field06).blnGetFlag = False
-        gPara取得M(C_Field07).blnGetFlag = False
-        gPara取得M(C_Field08).blnGetFlag = False
-        gPara取得M(C_Field09).blnGetFlag = False
-        gPara取得M(C_Field10).blnGetFlag = False
-        gPara取得M(C_Field11).blnGetFlag = False
-        gPara取得M(C_Field12).blnGetFlag = False
-        gPara取得M(C_Field13).blnGetFlag = False
-        gPara取得M(C_Field14).blnGetFlag = False
-        gPara取得M(C_Field15).blnGetFlag = False
-        gPara取得M(C_本年見出し).blnGetFlag = True
-        gPara取得M(C_前年見出し).blnGetFlag = True
-        gPara取得M(C_月01).blnGetFlag = True
-        gPara取得M(C_月02).blnGetFlag = False
-        gPara取得M(C_月03).blnGetFlag = True
-        gPara取得M(C_月04).blnGetFlag = True
-        gPara取得M(C_月05).blnGetFlag = False
-        gPara取得M(C_月06).blnGetFlag = False
+        gPara取得M(18).blnGetFlag = True
+        gPara取得M(19).blnGetFlag = False
+        gPara取得M(20).blnGetFlag = False
+        gPara取得M(21).blnGetFlag = False
+        gPara取得M(22).blnGetFlag = False
+        gPara取得M(23).blnGetFlag = True
+        gPara取得M(24).blnGetFlag = False
+        gPara取得M(25).blnGetFlag = False
+        gPara取得M(26).blnGetFlag = False
+        gPara取得M(27).blnGetFlag = False
+        gPara取得M(28).blnGetFlag = False
+        gPara取得M(29).blnGetFlag = False
+        gPara取得M(30).blnGetFlag = False
+        gPara取得M(31).blnGetFlag = False
+        gPara取得M(32).blnGetFlag = False
+        gPara取得M(33).blnGetFlag = False
+        gPara取得M(34).blnGetFlag = True
+        gPara取得M(35).blnGetFlag = True
+        gPara取得M(36).blnGetFlag = False
+        gPara取得M(37).blnGetFlag = False
+        gPara取得M(38).blnGetFlag = True
+        gPara取得M(39).blnGetFlag = False
+        gPara取得M(40).blnGetFlag = False
+        gPara取得M(41).blnGetFlag = False
+        gPara取得M(42).blnGetFlag = False
+        gPara取得M(43).blnGetFlag = False
+        gPara取得M(44).blnGetFlag = False
+        gPara取得M(45).blnGetFlag = False
+        gPara取得M(46).blnGetFlag = False
+        gPara取得M(47).blnGetFlag = False
+        gPara取得M(48).blnGetFlag = False
+        gPara取得M(49).blnGetFlag = False
+        gPara取得M(50).blnGetFlag = False
+        gPara取得M(51).blnGetFlag = False
+        gPara取得M(52).blnGetFlag = False
+        gPara取得M(53).blnGetFlag = True
+        gPara取得M(54).blnGetFlag = True
+        gPara取得M(55).blnGetFlag = True
+        gPara取得M(56).blnGetFlag = False
+        gPara取得M(57).blnGetFlag = True
+        gPara取得M(58).blnGetFlag = True
+        gPara取得M(59).blnGetFlag = False
+        gPara取得M(60).blnGetFlag = False
         gPara取得T(2).blnGetFlag = True
         gPara取得T(3).blnGetFlag = True
         gPara取得T(4).blnGetFlag = True
@@ -183,57 +183,57 @@ Partial Public Class mFrmMT1005
         gPara取得T(7).blnGetFlag = True
         gPara取得T(8).blnGetFlag = True
         gPara取得T(9).blnGetFlag = True
-        gPara取得T(C_携帯番号).blnGetFlag = True
-        gPara取得T(C_住所).blnGetFlag = True
+        gPara取得T(10).blnGetFlag = True
+        gPara取得T(11).blnGetFlag = True
         gPara取得T(12).blnGetFlag = False
         gPara取得T(13).blnGetFlag = False
-        gPara取得T(C_住所1).blnGetFlag = True
-        gPara取得T(C_住所2).blnGetFlag = True
+        gPara取得T(14).blnGetFlag = True
+        gPara取得T(15).blnGetFlag = True
         gPara取得T(16).blnGetFlag = True
         gPara取得T(17).blnGetFlag = True
-        gPara取得T(C_グループ2).blnGetFlag = True
-        gPara取得T(C_入会日付).blnGetFlag = False
-        gPara取得T(C_加入店舗).blnGetFlag = False
-        gPara取得T(C_担当者).blnGetFlag = False
-        gPara取得T(C_売掛).blnGetFlag = False
-        gPara取得T(C_締日).blnGetFlag = False
-        gPara取得T(C_履歴).blnGetFlag = False
-        gPara取得T(C_結婚).blnGetFlag = False
-        gPara取得T(C_職業).blnGetFlag = False
-        gPara取得T(C_ランク).blnGetFlag = False
-        gPara取得T(C_DM発行).blnGetFlag = False
-        gPara取得T(C_自由区分1).blnGetFlag = False
-        gPara取得T(C_自由区分2).blnGetFlag = False
-        gPara取得T(C_自由区分3).blnGetFlag = False
-        gPara取得T(C_自由区分4).blnGetFlag = False
-        gPara取得T(C_自由区分5).blnGetFlag = False
-        gPara取得T(C_自由区分6).blnGetFlag = False
-        gPara取得T(C_グループ3).blnGetFlag = False
-        gPara取得T(C_備考).blnGetFlag = False
-        gPara取得T(C_買物履歴).blnGetFlag = False
-        gPara取得T(C_Field01).blnGetFlag = False
-        gPara取得T(C_Field02).blnGetFlag = False
-        gPara取得T(C_Field03).blnGetFlag = False
-        gPara取得T(C_Field04).blnGetFlag = False
-        gPara取得T(C_Field05).blnGetFlag = False
-        gPara取得T(C_Field06).blnGetFlag = False
-        gPara取得T(C_Field07).blnGetFlag = False
-        gPara取得T(C_Field08).blnGetFlag = False
-        gPara取得T(C_Field09).blnGetFlag = False
-        gPara取得T(C_Field10).blnGetFlag = False
-        gPara取得T(C_Field11).blnGetFlag = False
-        gPara取得T(C_Field12).blnGetFlag = False
-        gPara取得T(C_Field13).blnGetFlag = False
-        gPara取得T(C_Field14).blnGetFlag = False
-        gPara取得T(C_Field15).blnGetFlag = False
-        gPara取得T(C_本年見出し).blnGetFlag = False
-        gPara取得T(C_前年見出し).blnGetFlag = False
-        gPara取得T(C_月01).blnGetFlag = False
-        gPara取得T(C_月02).blnGetFlag = False
-        gPara取得T(C_月03).blnGetFlag = False
-        gPara取得T(C_月04).blnGetFlag = False
-        gPara取得T(C_月05).blnGetFlag = False
-        gPara取得T(C_月06).blnGetFlag = False
+        gPara取得T(18).blnGetFlag = True
+        gPara取得T(19).blnGetFlag = False
+        gPara取得T(20).blnGetFlag = False
+        gPara取得T(21).blnGetFlag = False
+        gPara取得T(22).blnGetFlag = False
+        gPara取得T(23).blnGetFlag = False
+        gPara取得T(24).blnGetFlag = False
+        gPara取得T(25).blnGetFlag = False
+        gPara取得T(26).blnGetFlag = False
+        gPara取得T(27).blnGetFlag = False
+        gPara取得T(28).blnGetFlag = False
+        gPara取得T(29).blnGetFlag = False
+        gPara取得T(30).blnGetFlag = False
+        gPara取得T(31).blnGetFlag = False
+        gPara取得T(32).blnGetFlag = False
+        gPara取得T(33).blnGetFlag = False
+        gPara取得T(34).blnGetFlag = False
+        gPara取得T(35).blnGetFlag = False
+        gPara取得T(36).blnGetFlag = False
+        gPara取得T(37).blnGetFlag = False
+        gPara取得T(38).blnGetFlag = False
+        gPara取得T(39).blnGetFlag = False
+        gPara取得T(40).blnGetFlag = False
+        gPara取得T(41).blnGetFlag = False
+        gPara取得T(42).blnGetFlag = False
+        gPara取得T(43).blnGetFlag = False
+        gPara取得T(44).blnGetFlag = False
+        gPara取得T(45).blnGetFlag = False
+        gPara取得T(46).blnGetFlag = False
+        gPara取得T(47).blnGetFlag = False
+        gPara取得T(48).blnGetFlag = False
+        gPara取得T(49).blnGetFlag = False
+        gPara取得T(50).blnGetFlag = False
+        gPara取得T(51).blnGetFlag = False
+        gPara取得T(52).blnGetFlag = False
+        gPara取得T(53).blnGetFlag = False
+        gPara取得T(54).blnGetFlag = False
+        gPara取得T(55).blnGetFlag = False
+        gPara取得T(56).blnGetFlag = False
+        gPara取得T(57).blnGetFlag = False
+        gPara取得T(58).blnGetFlag = False
+        gPara取得T(59).blnGetFlag = False
+        gPara取得T(60).blnGetFlag = False
 
         frmFrmモニタ.gPara基本 = gPara基本
         frmFrmモニタ.gPara取得M = gPara取得M
@@ -256,12 +256,12 @@ Partial Public Class mFrmMT1005
             gFkey(6) = False
             gFkey(7) = False
             gFkey(8) = False
-            gFkey(C_携帯番号) = False
+            gFkey(10) = False
 
 
             CntFP.cntsubFP_Disp(1)
 
-            gobjCommDB.FncGET_MSG(C_住所2, 0)
+            gobjCommDB.FncGET_MSG(15, 0)
             gblnChk_Cancel = True
             MsgBox(gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, "確認")
         Else
@@ -341,7 +341,7 @@ Partial Public Class mFrmMT1005
                     ' the form "NM (name3:name4)".
                     If intDKubn = 2 Then
                         drwDataRow!NAME = CStr(drwDataRow!NAME) & " (" & FncSname_Nm_Get1(1, CInt(frmFrmモニタ.gdtbOutTableT.Rows(intRow)!DATA3)).Trim
-                        drwDataRow!NAME = CStr(drwDataRow!NAME) & ":" & FncSname_Nm_Get1(C_売掛, CInt(frmFrmモニタ.gdtbOutTableT.Rows(intRow)!DATA4)).Trim & ")"
+                        drwDataRow!NAME = CStr(drwDataRow!NAME) & ":" & FncSname_Nm_Get1(22, CInt(frmFrmモニタ.gdtbOutTableT.Rows(intRow)!DATA4)).Trim & ")"
                     End If
                     ' Non-sale rows carry no quantity. Their amount is taken from DATA1.
                     drwDataRow!KOSU = 0
@@ -376,9 +376,9 @@ Partial Public Class mFrmMT1005
             dgv履歴.Columns.Clear()
 
             With frmFrmモニタ
-                ' Columns are narrowed by 3.5% when the total row count is above C_担当者. For
+                ' Columns are narrowed by 3.5% when the total row count is above 21. For
                 ' example, a configured width of 120 becomes CInt(120 * 0.965) = 116.
-                If .gintRowCoM + .gintRowCoT <= C_担当者 Then
+                If .gintRowCoM + .gintRowCoT <= 21 Then
                     dblZoom = 1
                 Else
                     dblZoom = 0.965
@@ -403,7 +403,7 @@ Partial Public Class mFrmMT1005
             sub項目追加(intCol, C_Field13, dblZoom)
             sub項目追加(intCol, C_Field14, dblZoom)
             sub項目追加(intCol, C_Field15, dblZoom)
-            dgv履歴.ColumnHeadersHeight = C_ランク
+            dgv履歴.ColumnHeadersHeight = 27
 
 
             dgv履歴.DataSource = gdtb売上履歴

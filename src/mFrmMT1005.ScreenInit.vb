@@ -78,8 +78,7 @@ Partial Public Class mFrmMT1005
         gFkey(6) = False
         gFkey(7) = False
         gFkey(8) = False
-        ' C_携帯番号 equals 10, so this entry is function key slot 10.
-        gFkey(C_携帯番号) = False
+        gFkey(10) = False
         gFkey(12) = True
         gFkey(13) = True
         gFkey(17) = True

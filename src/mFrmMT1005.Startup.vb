@@ -240,8 +240,8 @@ Partial Public Class mFrmMT1005
 
         gcntTextBox(1) = txt顧客番号
         gcntTextBox(3) = txtフリガナ
-        gcntTextBox(C_ランク) = txt期間From
-        gcntTextBox(C_DM発行) = txt期間To
+        gcntTextBox(27) = txt期間From
+        gcntTextBox(28) = txt期間To
         'ボックスイベント追加
         For intCnt = 1 To gintMax項目
             ' Empty slots in the control array are skipped, so only the boxes assigned above get
@@ -307,17 +307,17 @@ Partial Public Class mFrmMT1005
         CntFP.mcntFPcolBColor(8) = gColBＣＳＶ
         CntFP.mcntFPcolFColor(8) = gColFＣＳＶ
 
-        CntFP.mcntFPintF_FUNC(C_携帯番号) = True
-        CntFP.mcntFPstrL_NAME(C_携帯番号) = "F10"
-        CntFP.mcntFPstrB_NAME(C_携帯番号) = "実績"
-        CntFP.mcntFPcolBColor(C_携帯番号) = gColB実績
-        CntFP.mcntFPcolFColor(C_携帯番号) = gColF実績
+        CntFP.mcntFPintF_FUNC(10) = True
+        CntFP.mcntFPstrL_NAME(10) = "F10"
+        CntFP.mcntFPstrB_NAME(10) = "実績"
+        CntFP.mcntFPcolBColor(10) = gColB実績
+        CntFP.mcntFPcolFColor(10) = gColF実績
 
-        CntFP.mcntFPintF_FUNC(C_住所) = True
-        CntFP.mcntFPstrL_NAME(C_住所) = "F11"
-        CntFP.mcntFPstrB_NAME(C_住所) = "顧客検索"
-        CntFP.mcntFPcolBColor(C_住所) = Color.LightGray
-        CntFP.mcntFPcolFColor(C_住所) = Color.Black
+        CntFP.mcntFPintF_FUNC(11) = True
+        CntFP.mcntFPstrL_NAME(11) = "F11"
+        CntFP.mcntFPstrB_NAME(11) = "顧客検索"
+        CntFP.mcntFPcolBColor(11) = Color.LightGray
+        CntFP.mcntFPcolFColor(11) = Color.Black
 
         CntFP.mcntFPintF_FUNC(12) = True
         CntFP.mcntFPstrL_NAME(12) = "F12"
@@ -337,9 +337,9 @@ Partial Public Class mFrmMT1005
         CntFP.mcntFPcolBColor(17) = gColB設定
         CntFP.mcntFPcolFColor(17) = gColF設定
 
-        ' Copy the enabled flags for keys 1 to C_履歴 after all slots are set, so gFkey matches what
+        ' Copy the enabled flags for keys 1 to 24 after all slots are set, so gFkey matches what
         ' the panel shows.
-        For intCnt = 1 To C_履歴
+        For intCnt = 1 To 24
             gFkey(intCnt) = CntFP.mcntFPintF_FUNC(intCnt)
         Next
 

@@ -35,7 +35,7 @@ Partial Public Class mFrmMT1005
     ' 備考:
     Private Sub subチェックボックス定義変換処理(ByVal strData() As String, ByVal intI As Integer)
 
-        ' strData(0) is never read. The row needs at least 31 entries, because C_自由区分2 (30) is the
+        ' strData(0) is never read. The row needs at least 31 entries, because 30 is the
         ' highest index, or an IndexOutOfRangeException is thrown.
         Dim i As Integer
         i = intI
@@ -50,34 +50,32 @@ Partial Public Class mFrmMT1005
 
         gudtチェックボックス項目Data(i).mintchkNm1_X = strData(8)
         gudtチェックボックス項目Data(i).mintchkNm1_Y = strData(9)
-        ' The C_ constants are used here only as column numbers: C_携帯番号 is 10, C_住所 is 11, and so
-        ' on up to C_自由区分2 at 30.
-        gudtチェックボックス項目Data(i).mstrchkNm1 = strData(C_携帯番号)
-        gudtチェックボックス項目Data(i).mblnchkNm2Flag = strData(C_住所)
+        gudtチェックボックス項目Data(i).mstrchkNm1 = strData(10)
+        gudtチェックボックス項目Data(i).mblnchkNm2Flag = strData(11)
 
         gudtチェックボックス項目Data(i).mintchkNm2_X = strData(12)
         gudtチェックボックス項目Data(i).mintchkNm2_Y = strData(13)
-        gudtチェックボックス項目Data(i).mstrchkNm2 = strData(C_住所1)
-        gudtチェックボックス項目Data(i).mblnchkNm3Flag = strData(C_住所2)
+        gudtチェックボックス項目Data(i).mstrchkNm2 = strData(14)
+        gudtチェックボックス項目Data(i).mblnchkNm3Flag = strData(15)
 
         gudtチェックボックス項目Data(i).mintchkNm3_X = strData(16)
         gudtチェックボックス項目Data(i).mintchkNm3_Y = strData(17)
-        gudtチェックボックス項目Data(i).mstrchkNm3 = strData(C_グループ2)
-        gudtチェックボックス項目Data(i).mblnchkNm4Flag = strData(C_入会日付)
+        gudtチェックボックス項目Data(i).mstrchkNm3 = strData(18)
+        gudtチェックボックス項目Data(i).mblnchkNm4Flag = strData(19)
 
-        gudtチェックボックス項目Data(i).mintchkNm4_X = strData(C_加入店舗)
-        gudtチェックボックス項目Data(i).mintchkNm4_Y = strData(C_担当者)
-        gudtチェックボックス項目Data(i).mstrchkNm4 = strData(C_売掛)
-        gudtチェックボックス項目Data(i).mblnchkNm5Flag = strData(C_締日)
+        gudtチェックボックス項目Data(i).mintchkNm4_X = strData(20)
+        gudtチェックボックス項目Data(i).mintchkNm4_Y = strData(21)
+        gudtチェックボックス項目Data(i).mstrchkNm4 = strData(22)
+        gudtチェックボックス項目Data(i).mblnchkNm5Flag = strData(23)
 
-        gudtチェックボックス項目Data(i).mintchkNm5_X = strData(C_履歴)
-        gudtチェックボックス項目Data(i).mintchkNm5_Y = strData(C_結婚)
-        gudtチェックボックス項目Data(i).mstrchkNm5 = strData(C_職業)
-        gudtチェックボックス項目Data(i).mblnchkNm6Flag = strData(C_ランク)
+        gudtチェックボックス項目Data(i).mintchkNm5_X = strData(24)
+        gudtチェックボックス項目Data(i).mintchkNm5_Y = strData(25)
+        gudtチェックボックス項目Data(i).mstrchkNm5 = strData(26)
+        gudtチェックボックス項目Data(i).mblnchkNm6Flag = strData(27)
 
-        gudtチェックボックス項目Data(i).mintchkNm6_X = strData(C_DM発行)
-        gudtチェックボックス項目Data(i).mintchkNm6_Y = strData(C_自由区分1)
-        gudtチェックボックス項目Data(i).mstrchkNm6 = strData(C_自由区分2)
+        gudtチェックボックス項目Data(i).mintchkNm6_X = strData(28)
+        gudtチェックボックス項目Data(i).mintchkNm6_Y = strData(29)
+        gudtチェックボックス項目Data(i).mstrchkNm6 = strData(30)
 
     End Sub
     '=========================================================================
@@ -104,32 +102,32 @@ Partial Public Class mFrmMT1005
 
         gudtラジオボックス項目Data(i).mintchkNm1_X = strData(8)
         gudtラジオボックス項目Data(i).mintchkNm1_Y = strData(9)
-        gudtラジオボックス項目Data(i).mstrchkNm1 = strData(C_携帯番号)
-        gudtラジオボックス項目Data(i).mblnchkNm2Flag = strData(C_住所)
+        gudtラジオボックス項目Data(i).mstrchkNm1 = strData(10)
+        gudtラジオボックス項目Data(i).mblnchkNm2Flag = strData(11)
 
         gudtラジオボックス項目Data(i).mintchkNm2_X = strData(12)
         gudtラジオボックス項目Data(i).mintchkNm2_Y = strData(13)
-        gudtラジオボックス項目Data(i).mstrchkNm2 = strData(C_住所1)
-        gudtラジオボックス項目Data(i).mblnchkNm3Flag = strData(C_住所2)
+        gudtラジオボックス項目Data(i).mstrchkNm2 = strData(14)
+        gudtラジオボックス項目Data(i).mblnchkNm3Flag = strData(15)
 
         gudtラジオボックス項目Data(i).mintchkNm3_X = strData(16)
         gudtラジオボックス項目Data(i).mintchkNm3_Y = strData(17)
-        gudtラジオボックス項目Data(i).mstrchkNm3 = strData(C_グループ2)
-        gudtラジオボックス項目Data(i).mblnchkNm4Flag = strData(C_入会日付)
+        gudtラジオボックス項目Data(i).mstrchkNm3 = strData(18)
+        gudtラジオボックス項目Data(i).mblnchkNm4Flag = strData(19)
 
-        gudtラジオボックス項目Data(i).mintchkNm4_X = strData(C_加入店舗)
-        gudtラジオボックス項目Data(i).mintchkNm4_Y = strData(C_担当者)
-        gudtラジオボックス項目Data(i).mstrchkNm4 = strData(C_売掛)
-        gudtラジオボックス項目Data(i).mblnchkNm5Flag = strData(C_締日)
+        gudtラジオボックス項目Data(i).mintchkNm4_X = strData(20)
+        gudtラジオボックス項目Data(i).mintchkNm4_Y = strData(21)
+        gudtラジオボックス項目Data(i).mstrchkNm4 = strData(22)
+        gudtラジオボックス項目Data(i).mblnchkNm5Flag = strData(23)
 
-        gudtラジオボックス項目Data(i).mintchkNm5_X = strData(C_履歴)
-        gudtラジオボックス項目Data(i).mintchkNm5_Y = strData(C_結婚)
-        gudtラジオボックス項目Data(i).mstrchkNm5 = strData(C_職業)
-        gudtラジオボックス項目Data(i).mblnchkNm6Flag = strData(C_ランク)
+        gudtラジオボックス項目Data(i).mintchkNm5_X = strData(24)
+        gudtラジオボックス項目Data(i).mintchkNm5_Y = strData(25)
+        gudtラジオボックス項目Data(i).mstrchkNm5 = strData(26)
+        gudtラジオボックス項目Data(i).mblnchkNm6Flag = strData(27)
 
-        gudtラジオボックス項目Data(i).mintchkNm6_X = strData(C_DM発行)
-        gudtラジオボックス項目Data(i).mintchkNm6_Y = strData(C_自由区分1)
-        gudtラジオボックス項目Data(i).mstrchkNm6 = strData(C_自由区分2)
+        gudtラジオボックス項目Data(i).mintchkNm6_X = strData(28)
+        gudtラジオボックス項目Data(i).mintchkNm6_Y = strData(29)
+        gudtラジオボックス項目Data(i).mstrchkNm6 = strData(30)
 
     End Sub
     '=========================================================================
@@ -142,7 +140,7 @@ Partial Public Class mFrmMT1005
     ' 備考:
     Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intI As Integer)
 
-        ' The row needs at least 19 entries, because C_グループ2 (18) is the highest index read. Index
+        ' The row needs at least 19 entries, because 18 is the highest index read. Index
         ' 0 is unused.
         Dim i As Integer
         i = intI
@@ -157,18 +155,17 @@ Partial Public Class mFrmMT1005
 
         gudt項目Data(i).mintHome = strData(8)
         gudt項目Data(i).mintOrder = strData(9)
-        ' C_携帯番号 (10), C_住所 (11), C_住所1 (14) and C_住所2 (15) are used only as column numbers.
-        gudt項目Data(i).mintNoteFlag = strData(C_携帯番号)
-        gudt項目Data(i).mstrNoteContents = strData(C_住所)
+        gudt項目Data(i).mintNoteFlag = strData(10)
+        gudt項目Data(i).mstrNoteContents = strData(11)
 
         gudt項目Data(i).mintToTxtFlag = strData(12)
         gudt項目Data(i).mlngInitFrom = strData(13)
-        gudt項目Data(i).mlngInitTo = strData(C_住所1)
-        gudt項目Data(i).mintNnsMaxByte = strData(C_住所2)
+        gudt項目Data(i).mlngInitTo = strData(14)
+        gudt項目Data(i).mintNnsMaxByte = strData(15)
 
         gudt項目Data(i).mintCopyFlag = strData(16)
         gudt項目Data(i).mstrMemo1 = strData(17)
-        gudt項目Data(i).mstrMemo2 = strData(C_グループ2)
+        gudt項目Data(i).mstrMemo2 = strData(18)
 
     End Sub
     '=========================================================================
@@ -180,12 +177,12 @@ Partial Public Class mFrmMT1005
     End Sub
 
     ''' <summary>
-    ''' C_履歴 is 24 here, so this copies gFkey(1) to gFkey(24), one entry per key F1 to F24, before
+    ''' Copies gFkey(1) to gFkey(24), one entry per key F1 to F24, before
     ''' the panel is drawn.
     ''' </summary>
     Private Sub subFkey_Function()
         Dim i As Integer
-        For i = 1 To C_履歴
+        For i = 1 To 24
             CntFP.mcntFPintF_FUNC(i) = gFkey(i)
         Next
         CntFP.cntsubFP_Disp(1)
@@ -430,8 +427,7 @@ Partial Public Class mFrmMT1005
 
         'ダイアログ表示
         With gobjCommDB
-            ' The constants are passed here as message numbers (C_職業 is 26).
-            If .FncGET_MSG(C_職業, C_職業) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+            If .FncGET_MSG(26, 26) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
         End With
         CntFP.cntsubFP_Disp(5)
         ' Both full-width and half-width spaces are removed from the title, so "顧客 売上" becomes
@@ -464,7 +460,7 @@ Partial Public Class mFrmMT1005
                     If fncCSV_Write_Item() = True Then
 
                         With gobjCommDB
-                            If .FncGET_MSG(C_ランク, C_ランク) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                            If .FncGET_MSG(27, 27) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
                         End With
                         CntFP.cntsubFP_Disp(5)
 
@@ -480,17 +476,17 @@ Partial Public Class mFrmMT1005
 
             Case 1      '９（キャンセル）が押された時
                 With gobjCommDB
-                    If .FncGET_MSG(C_担当者, C_担当者) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    If .FncGET_MSG(21, 21) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
                 End With
                 CntFP.cntsubFP_Disp(5)
             Case 2      '-1が押された時
                 With gobjCommDB
-                    If .FncGET_MSG(C_売掛, C_売掛) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    If .FncGET_MSG(22, 22) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
                 End With
                 CntFP.cntsubFP_Disp(5)
             Case Else   '上記以外のエラー発生時
                 With gobjCommDB
-                    If .FncGET_MSG(C_加入店舗, C_加入店舗) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    If .FncGET_MSG(20, 20) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
                 End With
                 CntFP.cntsubFP_Disp(5)
 
@@ -519,7 +515,7 @@ Partial Public Class mFrmMT1005
             With gobjCommDB
                 ' The write-error message number is the same one the export uses for unexpected
                 ' status values.
-                If .FncGET_MSG(C_加入店舗, C_加入店舗) = True Then
+                If .FncGET_MSG(20, 20) = True Then
                     MsgBox(.mstrMsg_1)
                 End If
             End With
@@ -553,7 +549,7 @@ Partial Public Class mFrmMT1005
             fncCSV_Write_Title = True
         Else
             With gobjCommDB
-                If .FncGET_MSG(C_加入店舗, C_加入店舗) = True Then
+                If .FncGET_MSG(20, 20) = True Then
                     MsgBox(.mstrMsg_1)
                 End If
             End With
