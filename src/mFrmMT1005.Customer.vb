@@ -107,7 +107,7 @@ Partial Public Class mFrmMT1005
 
         ' The customer master is read only when item 1 has mintFlag = 1. Otherwise this returns
         ' True without a fetch, and callers go on with whatever gobjKmf.mudtKMF already holds.
-        If gudt項目Data(1).mintFlag = 1 Then    '顧客CDチェック？
+        If gudt項目Data(C_顧客番号).mintFlag = 1 Then    '顧客CDチェック？
             gobjKmf.mintKaisya = gintIni会社
             gobjKmf.mlngCd = lngCd
             '顧客情報取得
@@ -157,7 +157,7 @@ Partial Public Class mFrmMT1005
 
         ElseIf txt顧客番号.Text = Nothing Then
             '値が無い場合、[一覧from項目]に掛け合わす
-            txt顧客番号.Text = VB.Format(gudt項目Data(1).mlngInitFrom, "#0")
+            txt顧客番号.Text = VB.Format(gudt項目Data(C_顧客番号).mlngInitFrom, "#0")
             gblnERR_On = True
 
         Else
@@ -171,7 +171,7 @@ Partial Public Class mFrmMT1005
                 If Not fncGetKMF(lngCD) Then
 
                     If gobjCommDB.FncGET_MSG(122, 86) = True Then
-                        CntFP.mcntFPstrMsg = gudt項目Data(1).mstrName & VB.Format(gobjKmf.mudtKMF(0).mlngCD, "#0 ") & gobjCommDB.mstrMsg_2
+                        CntFP.mcntFPstrMsg = gudt項目Data(C_顧客番号).mstrName & VB.Format(gobjKmf.mudtKMF(0).mlngCD, "#0 ") & gobjCommDB.mstrMsg_2
                         CntFP.cntsubFP_Disp(5)
                         txt顧客番号.Focus()
                     End If
@@ -215,7 +215,7 @@ Partial Public Class mFrmMT1005
 
     Private Sub lbl顧客番号_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl顧客番号.MouseClick
         ' When mintToTxtFlag is 1, clicking the label does nothing.
-        If gudt項目Data(1).mintToTxtFlag <> 1 Then
+        If gudt項目Data(C_顧客番号).mintToTxtFlag <> 1 Then
             'タグ処理
             subタグ処理()
         End If
@@ -340,7 +340,7 @@ Partial Public Class mFrmMT1005
             subFkey_Function()
 
             If gobjCommDB.FncGET_MSG(122, 86) = True Then
-                CntFP.mcntFPstrMsg = gudt項目Data(1).mstrName & VB.Format(glngKyaku, "#0 ") & gobjCommDB.mstrMsg_2
+                CntFP.mcntFPstrMsg = gudt項目Data(C_顧客番号).mstrName & VB.Format(glngKyaku, "#0 ") & gobjCommDB.mstrMsg_2
                 CntFP.cntsubFP_Disp(5)
                 ' The cancel flag and the clearing of the screen happen only when message 122/86
                 ' exists.

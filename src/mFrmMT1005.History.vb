@@ -107,7 +107,7 @@ Partial Public Class mFrmMT1005
 
         ' The member filter is applied only when item 1 is enabled. An empty or non-numeric
         ' customer number throws on conversion.
-        If gudt項目Data(1).mintFlag = 1 Then
+        If gudt項目Data(C_顧客番号).mintFlag = 1 Then
             '会員番号
             gPara基本(12).blnWhereFlag = True
             gPara基本(12).lngFrom = CType(txt顧客番号.Text, Long)
@@ -524,7 +524,7 @@ Partial Public Class mFrmMT1005
             ' An empty From box is filled with the configured initial value and flagged as an
             ' error state.
             If txt期間From.Text = Nothing Then
-                txt期間From.Text = CType(gudt項目Data(4).mlngInitFrom, String)
+                txt期間From.Text = CType(gudt項目Data(C_期間).mlngInitFrom, String)
                 gblnERR_On = True
             End If
             ' gblnFromTo is set by Enter in the From box. It copies From into To once, then is
@@ -553,7 +553,7 @@ Partial Public Class mFrmMT1005
 
             ' An empty To box is filled with the configured initial value, and focus stays on it.
             If txt期間To.Text = Nothing Then
-                txt期間To.Text = CType(gudt項目Data(4).mlngInitTo, String)
+                txt期間To.Text = CType(gudt項目Data(C_期間).mlngInitTo, String)
                 txt期間To.Focus()
                 gblnERR_On = True
             End If
@@ -581,7 +581,7 @@ Partial Public Class mFrmMT1005
     End Sub
 
     Private Sub txt期間From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt期間From.KeyDown
-        If gudt項目Data(4).mintCopyFlag = 1 Then
+        If gudt項目Data(C_期間).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If txt期間From.Text = Nothing Then
                     Exit Sub
@@ -597,7 +597,7 @@ Partial Public Class mFrmMT1005
 
     Private Sub lbl期間_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl期間.MouseClick
         ' The label opens the tag processing only when mintToTxtFlag is not 1.
-        If gudt項目Data(4).mintToTxtFlag <> 1 Then
+        If gudt項目Data(C_期間).mintToTxtFlag <> 1 Then
             Call subタグ処理()
         End If
     End Sub

@@ -20,8 +20,8 @@ Partial Public Class mFrmMT1005
         '顧客番号情報
         For intLoopCnt = 1 To C_買物履歴
 
-            ' The Case number is also the array index, so row n of gudt項目Data always drives
-            ' the controls in Case n. Inserting or reordering stored rows binds captions and
+            ' The Case value is also the array index, so row n of gudt項目Data always drives
+            ' the controls in the Case of value n. Inserting or reordering stored rows binds captions and
             ' positions to different controls. Row 0 never reaches the Select, and only its
             ' mstrMemo2 is used, for the title above. Rows above C_買物履歴 are not read by the
             ' loop; the point and card-number rows are read after it through their own
@@ -33,7 +33,7 @@ Partial Public Class mFrmMT1005
             ' controls with their designer visibility, position and caption.
             Select Case intLoopCnt
 
-                Case 1
+                Case C_顧客番号
                     ' mintFlag must be exactly 1 for anything to be applied. Any other value,
                     ' such as 0, 2 or -1, skips the whole row.
                     If gudt項目Data(intIndex).mintFlag = 1 Then
@@ -67,7 +67,7 @@ Partial Public Class mFrmMT1005
 
                     End If
 
-                Case 2
+                Case C_フリガナ
                     If gudt項目Data(intIndex).mintFlag = 1 Then
 
                         lblフリガナ.Text = gudt項目Data(intIndex).mstrName
@@ -88,7 +88,7 @@ Partial Public Class mFrmMT1005
 
                     End If
 
-                Case 3
+                Case C_カナ検索
                     If gudt項目Data(intIndex).mintFlag = 1 Then
 
                         ' The search button takes only its caption, tab settings and position
@@ -105,7 +105,7 @@ Partial Public Class mFrmMT1005
 
                     End If
 
-                Case 4
+                Case C_期間
                     If gudt項目Data(intIndex).mintFlag = 1 Then
 
                         lbl期間.Text = gudt項目Data(intIndex).mstrName
@@ -160,7 +160,7 @@ Partial Public Class mFrmMT1005
                         End If
                     End If
 
-                Case 5
+                Case C_グループ1
                     If gudt項目Data(intIndex).mintFlag = 1 Then
 
                         ' Group boxes show no caption. The stored mstrName is not applied, and
@@ -181,7 +181,7 @@ Partial Public Class mFrmMT1005
 
                     End If
 
-                Case 6
+                Case C_顧客名
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl顧客名.Text = gudt項目Data(intIndex).mstrName
                         lbl顧客名.BackColor = gColﾗﾍﾞﾙ背景色
@@ -197,7 +197,7 @@ Partial Public Class mFrmMT1005
                         lbl顧客名Value.Visible = True
                     End If
 
-                Case 7
+                Case C_生年月日
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl生年月日.Text = gudt項目Data(intIndex).mstrName
                         lbl生年月日.BackColor = gColﾗﾍﾞﾙ背景色
@@ -210,7 +210,7 @@ Partial Public Class mFrmMT1005
                         lbl生年月日Value.Visible = True
                     End If
 
-                Case 8
+                Case C_年齢
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl年齢.Text = gudt項目Data(intIndex).mstrName
                         lbl年齢.BackColor = gColﾗﾍﾞﾙ背景色
@@ -223,7 +223,7 @@ Partial Public Class mFrmMT1005
                         lbl年齢Value.Visible = True
                     End If
 
-                Case 9
+                Case C_電話番号
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl電話番号.Text = gudt項目Data(intIndex).mstrName
                         lbl電話番号.BackColor = gColﾗﾍﾞﾙ背景色
@@ -236,7 +236,7 @@ Partial Public Class mFrmMT1005
                         lbl電話番号Value.Visible = True
                     End If
 
-                Case 10
+                Case C_携帯番号
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl携帯番号.Text = gudt項目Data(intIndex).mstrName
                         lbl携帯番号.BackColor = gColﾗﾍﾞﾙ背景色
@@ -249,7 +249,7 @@ Partial Public Class mFrmMT1005
                         lbl携帯番号Value.Visible = True
                     End If
 
-                Case 11
+                Case C_住所
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl住所.Text = gudt項目Data(intIndex).mstrName
                         lbl住所.BackColor = gColﾗﾍﾞﾙ背景色
@@ -258,7 +258,7 @@ Partial Public Class mFrmMT1005
                         lbl住所.Visible = True
                     End If
 
-                Case 12
+                Case C_郵便番号
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl郵便番号.Text = gudt項目Data(intIndex).mstrName
                         lbl郵便番号.BackColor = gColﾗﾍﾞﾙ背景色
@@ -271,7 +271,7 @@ Partial Public Class mFrmMT1005
                         lbl郵便番号Value.Visible = True
                     End If
 
-                Case 13
+                Case C_性別
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl性別.Text = gudt項目Data(intIndex).mstrName
                         lbl性別.BackColor = gColﾗﾍﾞﾙ背景色
@@ -284,7 +284,7 @@ Partial Public Class mFrmMT1005
                         lbl性別Value.Visible = True
                     End If
 
-                Case 14
+                Case C_住所1
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl住所1Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl住所1Value.Left = lbl住所.Left + lbl住所.Width + 1
@@ -292,7 +292,7 @@ Partial Public Class mFrmMT1005
                         lbl住所1Value.Visible = True
                     End If
 
-                Case 15
+                Case C_住所2
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl住所2Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl住所2Value.Left = lbl住所.Left + lbl住所.Width + 1
@@ -300,7 +300,7 @@ Partial Public Class mFrmMT1005
                         lbl住所2Value.Visible = True
                     End If
 
-                Case 16
+                Case C_住所3
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl住所3Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl住所3Value.Left = lbl住所.Left + lbl住所.Width + 1
@@ -308,7 +308,7 @@ Partial Public Class mFrmMT1005
                         lbl住所3Value.Visible = True
                     End If
 
-                Case 17
+                Case C_メール
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lblメール.Text = gudt項目Data(intIndex).mstrName
                         lblメール.BackColor = gColﾗﾍﾞﾙ背景色
@@ -321,7 +321,7 @@ Partial Public Class mFrmMT1005
                         lblメールValue.Visible = True
                     End If
 
-                Case 18
+                Case C_グループ2
                     If gudt項目Data(intIndex).mintFlag = 1 Then
 
                         grpグループ2.Text = Nothing
@@ -337,7 +337,7 @@ Partial Public Class mFrmMT1005
 
                     End If
 
-                Case 19
+                Case C_入会日付
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl入会日付.Text = gudt項目Data(intIndex).mstrName
                         lbl入会日付.BackColor = gColﾗﾍﾞﾙ背景色
@@ -350,7 +350,7 @@ Partial Public Class mFrmMT1005
                         lbl入会日付Value.Visible = True
                     End If
 
-                Case 20
+                Case C_加入店舗
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl加入店舗.Text = gudt項目Data(intIndex).mstrName
                         lbl加入店舗.BackColor = gColﾗﾍﾞﾙ背景色
@@ -366,7 +366,7 @@ Partial Public Class mFrmMT1005
                         lbl加入店舗Value.Visible = True
                     End If
 
-                Case 21
+                Case C_担当者
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl担当者.Text = gudt項目Data(intIndex).mstrName
                         lbl担当者.BackColor = gColﾗﾍﾞﾙ背景色
@@ -380,7 +380,7 @@ Partial Public Class mFrmMT1005
                         lbl担当者Value.Visible = True
                     End If
 
-                Case 22
+                Case C_売掛
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl売掛.Text = gudt項目Data(intIndex).mstrName
                         lbl売掛.BackColor = gColﾗﾍﾞﾙ背景色
@@ -393,7 +393,7 @@ Partial Public Class mFrmMT1005
                         lbl売掛Value.Visible = True
                     End If
 
-                Case 23
+                Case C_締日
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl締日.Text = gudt項目Data(intIndex).mstrName
                         lbl締日.BackColor = gColﾗﾍﾞﾙ背景色
@@ -406,7 +406,7 @@ Partial Public Class mFrmMT1005
                         lbl締日Value.Visible = True
                     End If
 
-                Case 24
+                Case C_履歴
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl履歴.Text = gudt項目Data(intIndex).mstrName
                         lbl履歴.BackColor = gColﾗﾍﾞﾙ背景色
@@ -419,7 +419,7 @@ Partial Public Class mFrmMT1005
                         lbl履歴Value.Visible = True
                     End If
 
-                Case 25
+                Case C_結婚
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl結婚.Text = gudt項目Data(intIndex).mstrName
                         lbl結婚.BackColor = gColﾗﾍﾞﾙ背景色
@@ -432,7 +432,7 @@ Partial Public Class mFrmMT1005
                         lbl結婚Value.Visible = True
                     End If
 
-                Case 26
+                Case C_職業
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl職業.Text = gudt項目Data(intIndex).mstrName
                         lbl職業.BackColor = gColﾗﾍﾞﾙ背景色
@@ -445,7 +445,7 @@ Partial Public Class mFrmMT1005
                         lbl職業Value.Visible = True
                     End If
 
-                Case 27
+                Case C_ランク
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lblランク.Text = gudt項目Data(intIndex).mstrName
                         lblランク.BackColor = gColﾗﾍﾞﾙ背景色
@@ -458,7 +458,7 @@ Partial Public Class mFrmMT1005
                         lblランクValue.Visible = True
                     End If
 
-                Case 28
+                Case C_DM発行
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lblDM発行.Text = gudt項目Data(intIndex).mstrName
                         lblDM発行.BackColor = gColﾗﾍﾞﾙ背景色
@@ -472,7 +472,7 @@ Partial Public Class mFrmMT1005
                     End If
 
 
-                Case 29
+                Case C_自由区分1
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl自由区分1.Text = gudt項目Data(intIndex).mstrName
                         lbl自由区分1.BackColor = gColﾗﾍﾞﾙ背景色
@@ -485,7 +485,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分1Value.Visible = True
                     End If
 
-                Case 30
+                Case C_自由区分2
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl自由区分2.Text = gudt項目Data(intIndex).mstrName
                         lbl自由区分2.BackColor = gColﾗﾍﾞﾙ背景色
@@ -498,7 +498,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分2Value.Visible = True
                     End If
 
-                Case 31
+                Case C_自由区分3
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl自由区分3.Text = gudt項目Data(intIndex).mstrName
                         lbl自由区分3.BackColor = gColﾗﾍﾞﾙ背景色
@@ -511,7 +511,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分3Value.Visible = True
                     End If
 
-                Case 32
+                Case C_自由区分4
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl自由区分4.Text = gudt項目Data(intIndex).mstrName
                         lbl自由区分4.BackColor = gColﾗﾍﾞﾙ背景色
@@ -524,7 +524,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分4Value.Visible = True
                     End If
 
-                Case 33
+                Case C_自由区分5
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl自由区分5.Text = gudt項目Data(intIndex).mstrName
                         lbl自由区分5.BackColor = gColﾗﾍﾞﾙ背景色
@@ -537,7 +537,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分5Value.Visible = True
                     End If
 
-                Case 34
+                Case C_自由区分6
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl自由区分6.Text = gudt項目Data(intIndex).mstrName
                         lbl自由区分6.BackColor = gColﾗﾍﾞﾙ背景色
@@ -550,7 +550,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分6Value.Visible = True
                     End If
 
-                Case 35
+                Case C_グループ3
                     If gudt項目Data(intIndex).mintFlag = 1 Then
 
                         grpグループ3.Text = Nothing
@@ -566,7 +566,7 @@ Partial Public Class mFrmMT1005
 
                     End If
 
-                Case 36
+                Case C_備考
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl備考.Text = gudt項目Data(intIndex).mstrName
                         lbl備考.BackColor = gColﾗﾍﾞﾙ背景色
@@ -579,7 +579,7 @@ Partial Public Class mFrmMT1005
                         lbl備考Value.Visible = True
                     End If
 
-                Case 37
+                Case C_買物履歴
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         dgv履歴.Top = gudt項目Data(intIndex).mintPosY
                         dgv履歴.Left = gudt項目Data(intIndex).mintPosX
@@ -610,7 +610,7 @@ Partial Public Class mFrmMT1005
         End If
 
         intLoopCnt = C_カード番号
-        ' The card-number row follows the same input-field pattern as Case 1: caption, tab
+        ' The card-number row follows the same input-field pattern as Case C_顧客番号: caption, tab
         ' settings, byte limit, and a box placed one pixel right of its label.
         If gudt項目Data(intLoopCnt).mintFlag = 1 Then
 

@@ -23,7 +23,7 @@ Partial Public Class mFrmMT1005
 
         ' "#0" always prints at least one digit, so an initial value of 0 shows as "0" rather than
         ' blank.
-        txt顧客番号.Text = Format(gudt項目Data(1).mlngInitFrom, "#0")
+        txt顧客番号.Text = Format(gudt項目Data(C_顧客番号).mlngInitFrom, "#0")
         txtフリガナ.Text = Nothing
         ' The system date is an eight-digit yyyyMMdd integer; the "0000/00/00" mask turns it into
         ' yyyy/MM/dd text for CDate, which throws if the result is not a valid date.
