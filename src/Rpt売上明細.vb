@@ -19,7 +19,7 @@ Public Class Rpt売上明細
     ''' <summary>
     ''' Starting at 1 leaves the first row unshaded and shades the second, fourth and so on.
     ''' </summary>
-    Dim i As Integer = 1
+    Dim mintシマ行 As Integer = 1
     Dim mintGyo As Integer
     Dim mintDataMax As Integer
     ''' <summary>
@@ -225,7 +225,7 @@ Public Class Rpt売上明細
     ''' are added. These names must match the DataField names in the layout, or the text boxes stay
     ''' empty.
     ''' </summary>
-    Private Sub Rpt顧客抽出リスト_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
+    Private Sub Rpt売上明細_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize
 
         Call subヘッダー項目設定処理()
 
@@ -272,16 +272,11 @@ Public Class Rpt売上明細
     ''' This is called once per detail row. Each call copies the current table row into the report
     ''' fields.
     ''' </summary>
-    Private Sub Rpt顧客抽出リスト_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub Rpt売上明細_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
 
 
-        Dim pintRecCount As Integer = gdtb売上履歴.Columns.Count
-        Dim pintColCount As Integer
-        Dim mstrWork As String
         Dim keys(0) As Object
         Dim foundRow As DataRow
-
-        pintColCount = 0
 
         ' When there are no rows left, returning EOF ends the report. With an empty table this
         ' happens on the first call, and the progress maximum was set to -1.
@@ -290,7 +285,7 @@ Public Class Rpt売上明細
             Exit Sub
         End If
 
-        Dim mdtrow As DataRow = gdtb売上履歴.Rows(mintI)
+        Dim drwRow As DataRow = gdtb売上履歴.Rows(mintI)
 
         ' The progress bar is updated only when the print type is not 1.
         If gintPrintType <> 1 Then
@@ -302,10 +297,10 @@ Public Class Rpt売上明細
 
         ' The stored value is a plain number and is split by digit position. For example, 12345678
         ' becomes "1234/56/78". A value with fewer than eight digits is padded with leading zeros.
-        Me.Fields("S_DATE").Value = Format(mdtrow.Item("S_DATE"), "0000/00/00")
-        Me.Fields("TENPO").Value = Format(mdtrow.Item("TENPO"), "#0")
+        Me.Fields("S_DATE").Value = Format(drwRow.Item("S_DATE"), "0000/00/00")
+        Me.Fields("TENPO").Value = Format(drwRow.Item("TENPO"), "#0")
         '店舗名の追加
-        keys(0) = CInt(mdtrow("TENPO"))
+        keys(0) = CInt(drwRow("TENPO"))
         foundRow = gdtbTenpo.Rows.Find(keys)
         ' An unknown store code prints a blank name instead of stopping the report.
         If foundRow Is Nothing Then
@@ -315,10 +310,10 @@ Public Class Rpt売上明細
         End If
 
 
-        Me.Fields("TANTO").Value = Format(mdtrow.Item("TANTO"), "#0")
+        Me.Fields("TANTO").Value = Format(drwRow.Item("TANTO"), "#0")
         ' The same keys array is reused for the staff lookup, since it was only needed for the
         ' store search.
-        keys(0) = CInt(mdtrow("TANTO"))
+        keys(0) = CInt(drwRow("TANTO"))
         foundRow = gdtbTanto.Rows.Find(keys)
         If foundRow Is Nothing Then
             Me.Fields("TANTONM").Value = Nothing
@@ -327,21 +322,21 @@ Public Class Rpt売上明細
         End If
 
 
-        Me.Fields("KUBN").Value = mdtrow.Item("KUBN").ToString()
-        Me.Fields("REGNO").Value = Format(mdtrow.Item("REGNO"), "#0")
-        Me.Fields("DENP").Value = Format(mdtrow.Item("DENP"), "#0")
-        Me.Fields("GYO").Value = Format(mdtrow.Item("GYO"), "#0")
+        Me.Fields("KUBN").Value = drwRow.Item("KUBN").ToString()
+        Me.Fields("REGNO").Value = Format(drwRow.Item("REGNO"), "#0")
+        Me.Fields("DENP").Value = Format(drwRow.Item("DENP"), "#0")
+        Me.Fields("GYO").Value = Format(drwRow.Item("GYO"), "#0")
         ' CLng throws if JAN is DBNull, so every row needs a value in this column.
-        If CLng(mdtrow.Item("JAN")) = 99999999999999 Then   '仕入値引などではJANに９が登録されるため、印字しないようにする
+        If CLng(drwRow.Item("JAN")) = 99999999999999 Then   '仕入値引などではJANに９が登録されるため、印字しないようにする
             Me.Fields("JAN").Value = Nothing
         Else
-            Me.Fields("JAN").Value = Format(mdtrow.Item("JAN"), "#0")
+            Me.Fields("JAN").Value = Format(drwRow.Item("JAN"), "#0")
         End If
-        Me.Fields("NAME").Value = mdtrow.Item("NAME").ToString()
+        Me.Fields("NAME").Value = drwRow.Item("NAME").ToString()
         ' A thousands separator is added, so 1234567 prints as "1,234,567" and -500 prints as
         ' "-500".
-        Me.Fields("KOSU").Value = Format(mdtrow.Item("KOSU"), "#,##0")
-        Me.Fields("URKEI").Value = Format(mdtrow.Item("URKEI"), "#,##0")
+        Me.Fields("KOSU").Value = Format(drwRow.Item("KOSU"), "#,##0")
+        Me.Fields("URKEI").Value = Format(drwRow.Item("URKEI"), "#,##0")
 
         ' The index moves on only after every field is filled. An exception above leaves it on the
         ' same row.
@@ -364,16 +359,15 @@ Public Class Rpt売上明細
         Me.Detail.AddBookmark("(取引日付:" & (txtS_DATE.Value).ToString() & ")")
         'add start ver2.2 '↓2が来たらループ
         'シマシマ表示
-        Dim mintAmari As Integer
         ' The stripe counter is kept apart from the page line counter and never resets. Stripes
         ' therefore continue across page breaks instead of restarting on each page.
-        If i Mod 2 = 0 Then
+        If mintシマ行 Mod 2 = 0 Then
             Me.Detail.BackColor = System.Drawing.Color.Gainsboro
         Else
             Me.Detail.BackColor = Nothing
         End If
         
-        i = i + 1
+        mintシマ行 = mintシマ行 + 1
         'add end ver2.2 '↑2で来たフラグを戻す
 
         mintGyo += 1

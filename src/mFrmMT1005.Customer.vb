@@ -140,8 +140,6 @@ Partial Public Class mFrmMT1005
     ''********************************************************************************
     Private Sub txt顧客番号_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt顧客番号.LostFocus
 
-        Dim lngCD As Long
-
         'エラーフラグＯＦＦ
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl  'Ｆキーパネル切り替えのため
@@ -168,7 +166,7 @@ Partial Public Class mFrmMT1005
 
             'データ取得
             If gobjKmf.mudtKMF(0).mlngCD <> 0 Then
-                If Not fncGetKMF(lngCD) Then
+                If Not fncGetKMF(0) Then
 
                     If gobjCommDB.FncGET_MSG(122, 86) = True Then
                         CntFP.mcntFPstrMsg = gudt項目Data(C_顧客番号).mstrName & VB.Format(gobjKmf.mudtKMF(0).mlngCD, "#0 ") & gobjCommDB.mstrMsg_2
@@ -199,7 +197,7 @@ Partial Public Class mFrmMT1005
     ''*
     ''* 備考       :
     ''********************************************************************************
-    Private Sub txt顧客番号F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt顧客番号.KeyDown
+    Private Sub txt顧客番号_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt顧客番号.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Val gives 0 for empty text, "0" and text with no leading digits such as "ABC". All
             ' of these set the cancel flag instead of fetching.
@@ -356,23 +354,21 @@ Partial Public Class mFrmMT1005
     Private Function subPDFFile_Out() As Integer
 
         '----- CSV 書き出し ADD START 2011/05/12 -----
-        gobjCommDB.mstrCSV_Write_Title = VB.Replace(VB.Replace(gHeaderTitle, ChrW(&H3000), ""), Chr(&H20S), "") & "ＰＤＦ書出し"
+        gobjCommDB.mstrCSV_Write_Title = VB.Replace(VB.Replace(gHeaderTitle, "　", ""), " ", "") & "ＰＤＦ書出し"
         gobjCommDB.mstrCSV_Write_Path = gstrIniPDF_PATH
-        gobjCommDB.mstrCSV_Write_Name = VB.Replace(VB.Replace(gHeaderTitle, ChrW(&H3000), ""), Chr(&H20S), "") & "_" & gstrPGMID & ".PDF"
+        gobjCommDB.mstrCSV_Write_Name = VB.Replace(VB.Replace(gHeaderTitle, "　", ""), " ", "") & "_" & gstrPGMID & ".PDF"
         gobjCommDB.mstrCSV_Write_Filter = "PDFファイル(*.pdf)|*.PDF"
         gobjCommDB.mstrCSV_Write_Filter_Chk = ".PDF"
 
         gobjCommDB.pfcCSV_Write_Main()
 
-        Dim strPDF_OUT_Name As String   '2011/05/24
-        strPDF_OUT_Name = gobjCommDB.mstrCSV_Write_File_Name
-        Dim lngStatus As Integer
+        Dim intStatus As Integer
 
         With gobjCommDB
-            lngStatus = gobjCommDB.mintCSV_Write_Status     'ADD 2011/05/24
+            intStatus = gobjCommDB.mintCSV_Write_Status     'ADD 2011/05/24
             ' Write status 0, 1 and 2 map to messages 29, 21 and 23. Any other status uses 20. If
             ' the lookup fails, the panel redisplays its previous text.
-            Select Case lngStatus
+            Select Case intStatus
                 Case 0
                     If .FncGET_MSG(29, 29) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -400,7 +396,7 @@ Partial Public Class mFrmMT1005
         End With
 
         ' The raw write status is returned unchanged to the caller.
-        Return lngStatus
+        Return intStatus
 
 
     End Function

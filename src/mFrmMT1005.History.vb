@@ -17,9 +17,9 @@ Partial Public Class mFrmMT1005
         Dim objDB As clsCommDB.mclsCommDB
 
         Dim drwDKubn As DataRow
-        Dim strFIND(0) As Object
+        Dim objFind(0) As Object
 
-        Dim dtbSurf As DataTable
+        Dim dtbSort As DataTable
         Dim dvwView As DataView
         Dim drvRow As DataRowView
 
@@ -308,8 +308,8 @@ Partial Public Class mFrmMT1005
             '実売上以外
             For intRow = 0 To frmFrmモニタ.gintRowCoT - 1
                 intDKubn = CInt(frmFrmモニタ.gdtbOutTableT.Rows(intRow)!DKUBN)
-                strFIND(0) = CInt(frmFrmモニタ.gdtbOutTableT.Rows(intRow)!DKUBN)
-                drwDKubn = gdtbDKubn.Rows.Find(strFIND)
+                objFind(0) = intDKubn
+                drwDKubn = gdtbDKubn.Rows.Find(objFind)
                 ' A DKUBN code that is not in gdtbDKubn drops the row silently, so it never
                 ' appears in the history. Rows.Find needs gdtbDKubn to have a single-column
                 ' primary key.
@@ -357,20 +357,20 @@ Partial Public Class mFrmMT1005
             '並び替え
             strSort = "S_DATE desc , TENPO, TANTO, KUBN, REGNO, DENP, TYPE , GYO, JAN"
             dvwView = gdtb売上履歴.DefaultView
-            dtbSurf = gdtb売上履歴.Clone
+            dtbSort = gdtb売上履歴.Clone
             dvwView.Sort = strSort
 
             ' The rows are copied into a clone in view order because the grid is bound to the
             ' table itself, not to the sorted view. Binding the table directly would ignore the
             ' sort.
             For Each drvRow In dvwView
-                dtbSurf.ImportRow(drvRow.Row)
+                dtbSort.ImportRow(drvRow.Row)
             Next drvRow
 
             gdtb売上履歴.Clear()
             ' From here on the global table refers to the sorted copy. Anything still holding the
             ' old table or its DefaultView sees an empty table after the Clear above.
-            gdtb売上履歴 = dtbSurf
+            gdtb売上履歴 = dtbSort
 
 
             dgv履歴.Columns.Clear()

@@ -634,57 +634,57 @@ Partial Public Class mFrmMT1005
 
         intLoopCnt = 1
         If gudtチェックボックス項目Data(intLoopCnt).mintFlag = 1 Then
-            Dim btn顧客検索1 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm1Flag
-            Dim btn顧客検索2 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm2Flag
-            Dim btn顧客検索3 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm3Flag
-            Dim btn顧客検索4 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm4Flag
-            Dim btn顧客検索5 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm5Flag
-            Dim btn顧客検索6 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm6Flag
+            Dim bln顧客検索1 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm1Flag
+            Dim bln顧客検索2 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm2Flag
+            Dim bln顧客検索3 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm3Flag
+            Dim bln顧客検索4 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm4Flag
+            Dim bln顧客検索5 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm5Flag
+            Dim bln顧客検索6 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm6Flag
 
         End If
 
         intLoopCnt = 2
         If gudtチェックボックス項目Data(intLoopCnt).mintFlag = 1 Then
-            Dim btn顧客検索1 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm1Flag
-            Dim btn顧客検索2 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm2Flag
-            Dim btn顧客検索3 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm3Flag
-            Dim btn顧客検索4 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm4Flag
-            Dim btn顧客検索5 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm5Flag
-            Dim btn顧客検索6 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm6Flag
+            Dim bln顧客検索1 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm1Flag
+            Dim bln顧客検索2 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm2Flag
+            Dim bln顧客検索3 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm3Flag
+            Dim bln顧客検索4 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm4Flag
+            Dim bln顧客検索5 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm5Flag
+            Dim bln顧客検索6 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm6Flag
 
         End If
 
         intLoopCnt = 1
         If gudtラジオボックス項目Data(intLoopCnt).mintFlag = 1 Then
-            Dim btn性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
-            Dim btn性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag
-            Dim btn性別3 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm3Flag
-            Dim btn性別4 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm4Flag
-            Dim btn性別5 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm5Flag
-            Dim btn性別6 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm6Flag
+            Dim bln性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
+            Dim bln性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag
+            Dim bln性別3 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm3Flag
+            Dim bln性別4 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm4Flag
+            Dim bln性別5 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm5Flag
+            Dim bln性別6 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm6Flag
 
         End If
 
         intLoopCnt = 2
         If gudtラジオボックス項目Data(intLoopCnt).mintFlag = 1 Then
-            Dim btn性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
-            Dim btn性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag
-            Dim btn性別3 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm3Flag
-            Dim btn性別4 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm4Flag
-            Dim btn性別5 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm5Flag
-            Dim btn性別6 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm6Flag
+            Dim bln性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
+            Dim bln性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag
+            Dim bln性別3 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm3Flag
+            Dim bln性別4 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm4Flag
+            Dim bln性別5 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm5Flag
+            Dim bln性別6 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm6Flag
 
         End If
 
         If gudtラジオボックス項目Data.Length = 4 Then
             intLoopCnt = 3
             If gudtラジオボックス項目Data(intLoopCnt).mintFlag = 1 Then
-                Dim btn性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
-                Dim btn性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag
-                Dim btn性別3 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm3Flag
-                Dim btn性別4 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm4Flag
-                Dim btn性別5 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm5Flag
-                Dim btn性別6 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm6Flag
+                Dim bln性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
+                Dim bln性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag
+                Dim bln性別3 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm3Flag
+                Dim bln性別4 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm4Flag
+                Dim bln性別5 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm5Flag
+                Dim bln性別6 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm6Flag
 
             End If
         End If

@@ -188,17 +188,17 @@ Partial Public Class mFrmMT1005
         CntFP.cntsubFP_Disp(1)
     End Sub
     Private Sub subTextBox_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim intResult As Integer
-        intResult = CType(sender, System.Windows.Forms.TextBox).Tag
+        Dim intTag As Integer
+        intTag = CType(sender, System.Windows.Forms.TextBox).Tag
         ' Tags 5 and 4 share row 4's definition. Any other Tag is used directly as the row index.
-        If intResult = 5 Then intResult = 4
+        If intTag = 5 Then intTag = 4
         ' A row with mintTabStop 0 is skipped forward. The cancel flag is set first, so the
         ' card-number LostFocus check does not run during the skip.
-        If gudt項目Data(intResult).mintTabStop = 0 Then
+        If gudt項目Data(intTag).mintTabStop = 0 Then
             gblnChk_Cancel = True
             SelectNextControl(ActiveControl, True, True, True, True)
         Else
-            lblMemo1.Text = gudt項目Data(intResult).mstrMemo1
+            lblMemo1.Text = gudt項目Data(intTag).mstrMemo1
         End If
     End Sub
     Private Sub subTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -313,7 +313,7 @@ Partial Public Class mFrmMT1005
         gblnChk_Cancel = True
     End Sub
 
-    Private Sub Label1_Click(sender As System.Object, e As System.EventArgs) Handles lblポイントValue.Click
+    Private Sub lblポイントValue_Click(sender As System.Object, e As System.EventArgs) Handles lblポイントValue.Click
 
     End Sub
 
