@@ -32,7 +32,7 @@ Partial Public Class FrmMT1005_実績
                             ' The count label sits one pixel below the caption, using the
                             ' caption's Height at run time: mintPosY 100 and a caption 20 high put
                             ' it at 121.
-                            lbl本年来店数.Top = .mintPosY + lbl本年.Height + 1
+                            lbl本年来店数.Top = .mintPosY + lbl本年.Height + mFrmMT1005.C_Gap_Y
                             ' The amount label copies the count label's Top, so it must be set
                             ' after the count label's Top.
                             lbl本年買上額.Top = lbl本年来店数.Top
@@ -43,7 +43,7 @@ Partial Public Class FrmMT1005_実績
                             ' mintPosX 10 and a count label 80 wide give Left 91. A change to the
                             ' count label's Width shifts this column, and through the month rows
                             ' every amount below it.
-                            lbl本年買上額.Left = .mintPosX + lbl本年来店数.Width + 1
+                            lbl本年買上額.Left = .mintPosX + lbl本年来店数.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl本年.Visible = True
                             lbl本年来店数.Visible = True
@@ -63,14 +63,14 @@ Partial Public Class FrmMT1005_実績
                             lbl前年.Top = .mintPosY
                             ' Same stacking as the 本年 block: count one pixel under the caption,
                             ' amount on the same row.
-                            lbl前年来店数.Top = .mintPosY + lbl前年.Height + 1
+                            lbl前年来店数.Top = .mintPosY + lbl前年.Height + mFrmMT1005.C_Gap_Y
                             lbl前年買上額.Top = lbl前年来店数.Top
                             '位置設定
                             lbl前年.Left = .mintPosX
                             lbl前年来店数.Left = .mintPosX
                             ' The month rows read this Left for every last-year amount, so a wider
                             ' count label moves that whole column.
-                            lbl前年買上額.Left = .mintPosX + lbl前年来店数.Width + 1
+                            lbl前年買上額.Left = .mintPosX + lbl前年来店数.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl前年.Visible = True
                             lbl前年来店数.Visible = True
@@ -490,7 +490,7 @@ Partial Public Class FrmMT1005_実績
                             ' The value goes one pixel right of its caption, using the caption's
                             ' Width at run time: mintPosX 200 and a caption 100 wide put the value
                             ' at 301.
-                            lbl当月買上額Value.Left = .mintPosX + lbl当月買上額.Width + 1
+                            lbl当月買上額Value.Left = .mintPosX + lbl当月買上額.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl当月買上額.Visible = True
                             lbl当月買上額Value.Visible = True
@@ -508,7 +508,7 @@ Partial Public Class FrmMT1005_実績
                             lbl当月点数.Left = .mintPosX
                             ' Same caption-plus-value rule: value Left is mintPosX plus the
                             ' caption Width plus one.
-                            lbl当月点数Value.Left = .mintPosX + lbl当月点数.Width + 1
+                            lbl当月点数Value.Left = .mintPosX + lbl当月点数.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl当月点数.Visible = True
                             lbl当月点数Value.Visible = True
@@ -525,7 +525,7 @@ Partial Public Class FrmMT1005_実績
                             lbl当期買上額.Left = .mintPosX
                             ' Value placed one pixel past the caption's right edge, as for the
                             ' monthly amount.
-                            lbl当期買上額Value.Left = .mintPosX + lbl当期買上額.Width + 1
+                            lbl当期買上額Value.Left = .mintPosX + lbl当期買上額.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl当期買上額.Visible = True
                             lbl当期買上額Value.Visible = True
@@ -541,7 +541,7 @@ Partial Public Class FrmMT1005_実績
                             '位置設定
                             lbl当期点数.Left = .mintPosX
                             ' Value placed one pixel past the caption's right edge.
-                            lbl当期点数Value.Left = .mintPosX + lbl当期点数.Width + 1
+                            lbl当期点数Value.Left = .mintPosX + lbl当期点数.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl当期点数.Visible = True
                             lbl当期点数Value.Visible = True
@@ -557,7 +557,7 @@ Partial Public Class FrmMT1005_実績
                             '位置設定
                             lbl累計買上額.Left = .mintPosX
                             ' Value placed one pixel past the caption's right edge.
-                            lbl累計買上額Value.Left = .mintPosX + lbl累計買上額.Width + 1
+                            lbl累計買上額Value.Left = .mintPosX + lbl累計買上額.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl累計買上額.Visible = True
                             lbl累計買上額Value.Visible = True
@@ -573,7 +573,7 @@ Partial Public Class FrmMT1005_実績
                             '位置設定
                             lbl累計点数.Left = .mintPosX
                             ' Value placed one pixel past the caption's right edge.
-                            lbl累計点数Value.Left = .mintPosX + lbl累計点数.Width + 1
+                            lbl累計点数Value.Left = .mintPosX + lbl累計点数.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl累計点数.Visible = True
                             lbl累計点数Value.Visible = True
@@ -602,7 +602,7 @@ Partial Public Class FrmMT1005_実績
                             lbl最終買上日.Left = .mintPosX
                             ' The value is offset by the caption's Width, so resizing the caption
                             ' moves the value with it.
-                            lbl最終買上日Value.Left = .mintPosX + lbl最終買上日.Width + 1
+                            lbl最終買上日Value.Left = .mintPosX + lbl最終買上日.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl最終買上日.Visible = True
                             lbl最終買上日Value.Visible = True
@@ -618,7 +618,7 @@ Partial Public Class FrmMT1005_実績
                             '位置設定
                             lbl最終買上額.Left = .mintPosX
                             ' Value placed one pixel past the caption's right edge.
-                            lbl最終買上額Value.Left = .mintPosX + lbl最終買上額.Width + 1
+                            lbl最終買上額Value.Left = .mintPosX + lbl最終買上額.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl最終買上額.Visible = True
                             lbl最終買上額Value.Visible = True
@@ -644,7 +644,7 @@ Partial Public Class FrmMT1005_実績
                             lbl売掛残高.Left = .mintPosX
                             ' The value is offset by the caption's Width, so resizing the caption
                             ' moves the value with it.
-                            lbl売掛残高Value.Left = .mintPosX + lbl売掛残高.Width + 1
+                            lbl売掛残高Value.Left = .mintPosX + lbl売掛残高.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl売掛残高.Visible = True
                             lbl売掛残高Value.Visible = True
@@ -660,7 +660,7 @@ Partial Public Class FrmMT1005_実績
                             '位置設定
                             lbl過去ポイント.Left = .mintPosX
                             ' Value placed one pixel past the caption's right edge.
-                            lbl過去ポイントValue.Left = .mintPosX + lbl過去ポイント.Width + 1
+                            lbl過去ポイントValue.Left = .mintPosX + lbl過去ポイント.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl過去ポイント.Visible = True
                             lbl過去ポイントValue.Visible = True
@@ -676,7 +676,7 @@ Partial Public Class FrmMT1005_実績
                             '位置設定
                             lbl現在ポイント.Left = .mintPosX
                             ' Value placed one pixel past the caption's right edge.
-                            lbl現在ポイントValue.Left = .mintPosX + lbl現在ポイント.Width + 1
+                            lbl現在ポイントValue.Left = .mintPosX + lbl現在ポイント.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl現在ポイント.Visible = True
                             lbl現在ポイントValue.Visible = True
@@ -692,7 +692,7 @@ Partial Public Class FrmMT1005_実績
                             '位置設定
                             lbl累計ポイント.Left = .mintPosX
                             ' Value placed one pixel past the caption's right edge.
-                            lbl累計ポイントValue.Left = .mintPosX + lbl累計ポイント.Width + 1
+                            lbl累計ポイントValue.Left = .mintPosX + lbl累計ポイント.Width + mFrmMT1005.C_Gap_X
                             '表示
                             lbl累計ポイント.Visible = True
                             lbl累計ポイントValue.Visible = True

@@ -60,7 +60,7 @@ Partial Public Class mFrmMT1005
                         ' label 80 wide, the box Left is 120 + 80 + 1 = 201. The label's Width
                         ' is read after its Text is assigned, so a label that sizes itself to
                         ' its caption pushes the box along with it.
-                        txt顧客番号.Left = gudt項目Data(intIndex).mintPosX + lbl顧客番号.Width + 1
+                        txt顧客番号.Left = gudt項目Data(intIndex).mintPosX + lbl顧客番号.Width + C_Gap_X
 
                         lbl顧客番号.Visible = True
                         txt顧客番号.Visible = True
@@ -81,7 +81,7 @@ Partial Public Class mFrmMT1005
                         lblフリガナ.Top = gudt項目Data(intIndex).mintPosY
                         txtフリガナ.Top = gudt項目Data(intIndex).mintPosY
                         lblフリガナ.Left = gudt項目Data(intIndex).mintPosX
-                        txtフリガナ.Left = gudt項目Data(intIndex).mintPosX + lblフリガナ.Width + 1
+                        txtフリガナ.Left = gudt項目Data(intIndex).mintPosX + lblフリガナ.Width + C_Gap_X
 
                         lblフリガナ.Visible = True
                         txtフリガナ.Visible = True
@@ -134,15 +134,15 @@ Partial Public Class mFrmMT1005
                         cbo期間To.Top = gudt項目Data(intIndex).mintPosY
 
                         lbl期間.Left = gudt項目Data(intIndex).mintPosX
-                        txt期間From.Left = gudt項目Data(intIndex).mintPosX + lbl期間.Width + 1
+                        txt期間From.Left = gudt項目Data(intIndex).mintPosX + lbl期間.Width + C_Gap_X
                         ' The period controls are chained left to right, each starting one
                         ' pixel after the right edge of the one before it. With the From box
                         ' at Left 201 and Width 80, cbo期間From starts at 282. Widening any of
                         ' them in the designer shifts everything after it.
-                        cbo期間From.Left = txt期間From.Left + txt期間From.Width + 1
-                        lbl期間から.Left = cbo期間From.Left + cbo期間From.Width + 1
-                        txt期間To.Left = lbl期間から.Left + lbl期間から.Width + 1
-                        cbo期間To.Left = txt期間To.Left + txt期間To.Width + 1
+                        cbo期間From.Left = txt期間From.Left + txt期間From.Width + C_Gap_X
+                        lbl期間から.Left = cbo期間From.Left + cbo期間From.Width + C_Gap_X
+                        txt期間To.Left = lbl期間から.Left + lbl期間から.Width + C_Gap_X
+                        cbo期間To.Left = txt期間To.Left + txt期間To.Width + C_Gap_X
 
                         lbl期間.Visible = True
                         txt期間From.Visible = True
@@ -191,7 +191,7 @@ Partial Public Class mFrmMT1005
                         ' Value labels use the same rule as input boxes and start one pixel
                         ' past the right edge of their caption label. Their Top is taken from
                         ' the same PosY, so caption and value share a row.
-                        lbl顧客名Value.Left = lbl顧客名.Left + lbl顧客名.Width + 1
+                        lbl顧客名Value.Left = lbl顧客名.Left + lbl顧客名.Width + C_Gap_X
                         lbl顧客名Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl顧客名.Visible = True
                         lbl顧客名Value.Visible = True
@@ -204,7 +204,7 @@ Partial Public Class mFrmMT1005
                         lbl生年月日.Top = gudt項目Data(intIndex).mintPosY
                         lbl生年月日Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl生年月日.Left = gudt項目Data(intIndex).mintPosX
-                        lbl生年月日Value.Left = lbl生年月日.Left + lbl生年月日.Width + 1
+                        lbl生年月日Value.Left = lbl生年月日.Left + lbl生年月日.Width + C_Gap_X
                         lbl生年月日Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl生年月日.Visible = True
                         lbl生年月日Value.Visible = True
@@ -217,7 +217,7 @@ Partial Public Class mFrmMT1005
                         lbl年齢.Top = gudt項目Data(intIndex).mintPosY
                         lbl年齢Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl年齢.Left = gudt項目Data(intIndex).mintPosX
-                        lbl年齢Value.Left = lbl年齢.Left + lbl年齢.Width + 1
+                        lbl年齢Value.Left = lbl年齢.Left + lbl年齢.Width + C_Gap_X
                         lbl年齢Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl年齢.Visible = True
                         lbl年齢Value.Visible = True
@@ -230,7 +230,7 @@ Partial Public Class mFrmMT1005
                         lbl電話番号.Top = gudt項目Data(intIndex).mintPosY
                         lbl電話番号Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl電話番号.Left = gudt項目Data(intIndex).mintPosX
-                        lbl電話番号Value.Left = lbl電話番号.Left + lbl電話番号.Width + 1
+                        lbl電話番号Value.Left = lbl電話番号.Left + lbl電話番号.Width + C_Gap_X
                         lbl電話番号Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl電話番号.Visible = True
                         lbl電話番号Value.Visible = True
@@ -243,7 +243,7 @@ Partial Public Class mFrmMT1005
                         lbl携帯番号.Top = gudt項目Data(intIndex).mintPosY
                         lbl携帯番号Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl携帯番号.Left = gudt項目Data(intIndex).mintPosX
-                        lbl携帯番号Value.Left = lbl携帯番号.Left + lbl携帯番号.Width + 1
+                        lbl携帯番号Value.Left = lbl携帯番号.Left + lbl携帯番号.Width + C_Gap_X
                         lbl携帯番号Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl携帯番号.Visible = True
                         lbl携帯番号Value.Visible = True
@@ -265,7 +265,7 @@ Partial Public Class mFrmMT1005
                         lbl郵便番号.Top = gudt項目Data(intIndex).mintPosY
                         lbl郵便番号Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl郵便番号.Left = gudt項目Data(intIndex).mintPosX
-                        lbl郵便番号Value.Left = lbl郵便番号.Left + lbl郵便番号.Width + 1
+                        lbl郵便番号Value.Left = lbl郵便番号.Left + lbl郵便番号.Width + C_Gap_X
                         lbl郵便番号Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl郵便番号.Visible = True
                         lbl郵便番号Value.Visible = True
@@ -278,7 +278,7 @@ Partial Public Class mFrmMT1005
                         lbl性別.Top = gudt項目Data(intIndex).mintPosY
                         lbl性別Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl性別.Left = gudt項目Data(intIndex).mintPosX
-                        lbl性別Value.Left = lbl性別.Left + lbl性別.Width + 1
+                        lbl性別Value.Left = lbl性別.Left + lbl性別.Width + C_Gap_X
                         lbl性別Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl性別.Visible = True
                         lbl性別Value.Visible = True
@@ -287,7 +287,7 @@ Partial Public Class mFrmMT1005
                 Case C_住所1
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl住所1Value.Top = gudt項目Data(intIndex).mintPosY
-                        lbl住所1Value.Left = lbl住所.Left + lbl住所.Width + 1
+                        lbl住所1Value.Left = lbl住所.Left + lbl住所.Width + C_Gap_X
                         lbl住所1Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl住所1Value.Visible = True
                     End If
@@ -295,7 +295,7 @@ Partial Public Class mFrmMT1005
                 Case C_住所2
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl住所2Value.Top = gudt項目Data(intIndex).mintPosY
-                        lbl住所2Value.Left = lbl住所.Left + lbl住所.Width + 1
+                        lbl住所2Value.Left = lbl住所.Left + lbl住所.Width + C_Gap_X
                         lbl住所2Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl住所2Value.Visible = True
                     End If
@@ -303,7 +303,7 @@ Partial Public Class mFrmMT1005
                 Case C_住所3
                     If gudt項目Data(intIndex).mintFlag = 1 Then
                         lbl住所3Value.Top = gudt項目Data(intIndex).mintPosY
-                        lbl住所3Value.Left = lbl住所.Left + lbl住所.Width + 1
+                        lbl住所3Value.Left = lbl住所.Left + lbl住所.Width + C_Gap_X
                         lbl住所3Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl住所3Value.Visible = True
                     End If
@@ -315,7 +315,7 @@ Partial Public Class mFrmMT1005
                         lblメール.Top = gudt項目Data(intIndex).mintPosY
                         lblメールValue.Top = gudt項目Data(intIndex).mintPosY
                         lblメール.Left = gudt項目Data(intIndex).mintPosX
-                        lblメールValue.Left = lblメール.Left + lblメール.Width + 1
+                        lblメールValue.Left = lblメール.Left + lblメール.Width + C_Gap_X
                         lblメールValue.BackColor = gColﾃﾞｰﾀ背景色
                         lblメール.Visible = True
                         lblメールValue.Visible = True
@@ -344,7 +344,7 @@ Partial Public Class mFrmMT1005
                         lbl入会日付.Top = gudt項目Data(intIndex).mintPosY
                         lbl入会日付Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl入会日付.Left = gudt項目Data(intIndex).mintPosX
-                        lbl入会日付Value.Left = lbl入会日付.Left + lbl入会日付.Width + 1
+                        lbl入会日付Value.Left = lbl入会日付.Left + lbl入会日付.Width + C_Gap_X
                         lbl入会日付Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl入会日付.Visible = True
                         lbl入会日付Value.Visible = True
@@ -357,7 +357,7 @@ Partial Public Class mFrmMT1005
                         lbl加入店舗.Top = gudt項目Data(intIndex).mintPosY
                         lbl加入店舗Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl加入店舗.Left = gudt項目Data(intIndex).mintPosX
-                        lbl加入店舗Value.Left = lbl加入店舗.Left + lbl加入店舗.Width + 1
+                        lbl加入店舗Value.Left = lbl加入店舗.Left + lbl加入店舗.Width + C_Gap_X
                         ' Only the store and staff value labels are set to MiddleLeft here.
                         ' Other value labels keep the alignment set in the designer.
                         lbl加入店舗Value.TextAlign = Drawing.ContentAlignment.MiddleLeft
@@ -373,7 +373,7 @@ Partial Public Class mFrmMT1005
                         lbl担当者.Top = gudt項目Data(intIndex).mintPosY
                         lbl担当者Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl担当者.Left = gudt項目Data(intIndex).mintPosX
-                        lbl担当者Value.Left = lbl担当者.Left + lbl担当者.Width + 1
+                        lbl担当者Value.Left = lbl担当者.Left + lbl担当者.Width + C_Gap_X
                         lbl担当者Value.TextAlign = Drawing.ContentAlignment.MiddleLeft
                         lbl担当者Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl担当者.Visible = True
@@ -387,7 +387,7 @@ Partial Public Class mFrmMT1005
                         lbl売掛.Top = gudt項目Data(intIndex).mintPosY
                         lbl売掛Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl売掛.Left = gudt項目Data(intIndex).mintPosX
-                        lbl売掛Value.Left = lbl売掛.Left + lbl売掛.Width + 1
+                        lbl売掛Value.Left = lbl売掛.Left + lbl売掛.Width + C_Gap_X
                         lbl売掛Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl売掛.Visible = True
                         lbl売掛Value.Visible = True
@@ -400,7 +400,7 @@ Partial Public Class mFrmMT1005
                         lbl締日.Top = gudt項目Data(intIndex).mintPosY
                         lbl締日Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl締日.Left = gudt項目Data(intIndex).mintPosX
-                        lbl締日Value.Left = lbl締日.Left + lbl締日.Width + 1
+                        lbl締日Value.Left = lbl締日.Left + lbl締日.Width + C_Gap_X
                         lbl締日Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl締日.Visible = True
                         lbl締日Value.Visible = True
@@ -413,7 +413,7 @@ Partial Public Class mFrmMT1005
                         lbl履歴.Top = gudt項目Data(intIndex).mintPosY
                         lbl履歴Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl履歴.Left = gudt項目Data(intIndex).mintPosX
-                        lbl履歴Value.Left = lbl履歴.Left + lbl履歴.Width + 1
+                        lbl履歴Value.Left = lbl履歴.Left + lbl履歴.Width + C_Gap_X
                         lbl履歴Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl履歴.Visible = True
                         lbl履歴Value.Visible = True
@@ -426,7 +426,7 @@ Partial Public Class mFrmMT1005
                         lbl結婚.Top = gudt項目Data(intIndex).mintPosY
                         lbl結婚Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl結婚.Left = gudt項目Data(intIndex).mintPosX
-                        lbl結婚Value.Left = lbl結婚.Left + lbl結婚.Width + 1
+                        lbl結婚Value.Left = lbl結婚.Left + lbl結婚.Width + C_Gap_X
                         lbl結婚Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl結婚.Visible = True
                         lbl結婚Value.Visible = True
@@ -439,7 +439,7 @@ Partial Public Class mFrmMT1005
                         lbl職業.Top = gudt項目Data(intIndex).mintPosY
                         lbl職業Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl職業.Left = gudt項目Data(intIndex).mintPosX
-                        lbl職業Value.Left = lbl職業.Left + lbl職業.Width + 1
+                        lbl職業Value.Left = lbl職業.Left + lbl職業.Width + C_Gap_X
                         lbl職業Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl職業.Visible = True
                         lbl職業Value.Visible = True
@@ -452,7 +452,7 @@ Partial Public Class mFrmMT1005
                         lblランク.Top = gudt項目Data(intIndex).mintPosY
                         lblランクValue.Top = gudt項目Data(intIndex).mintPosY
                         lblランク.Left = gudt項目Data(intIndex).mintPosX
-                        lblランクValue.Left = lblランク.Left + lblランク.Width + 1
+                        lblランクValue.Left = lblランク.Left + lblランク.Width + C_Gap_X
                         lblランクValue.BackColor = gColﾃﾞｰﾀ背景色
                         lblランク.Visible = True
                         lblランクValue.Visible = True
@@ -465,7 +465,7 @@ Partial Public Class mFrmMT1005
                         lblDM発行.Top = gudt項目Data(intIndex).mintPosY
                         lblDM発行Value.Top = gudt項目Data(intIndex).mintPosY
                         lblDM発行.Left = gudt項目Data(intIndex).mintPosX
-                        lblDM発行Value.Left = lblDM発行.Left + lblDM発行.Width + 1
+                        lblDM発行Value.Left = lblDM発行.Left + lblDM発行.Width + C_Gap_X
                         lblDM発行Value.BackColor = gColﾃﾞｰﾀ背景色
                         lblDM発行.Visible = True
                         lblDM発行Value.Visible = True
@@ -479,7 +479,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分1.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分1Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分1.Left = gudt項目Data(intIndex).mintPosX
-                        lbl自由区分1Value.Left = lbl自由区分1.Left + lbl自由区分1.Width + 1
+                        lbl自由区分1Value.Left = lbl自由区分1.Left + lbl自由区分1.Width + C_Gap_X
                         lbl自由区分1Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl自由区分1.Visible = True
                         lbl自由区分1Value.Visible = True
@@ -492,7 +492,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分2.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分2Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分2.Left = gudt項目Data(intIndex).mintPosX
-                        lbl自由区分2Value.Left = lbl自由区分2.Left + lbl自由区分2.Width + 1
+                        lbl自由区分2Value.Left = lbl自由区分2.Left + lbl自由区分2.Width + C_Gap_X
                         lbl自由区分2Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl自由区分2.Visible = True
                         lbl自由区分2Value.Visible = True
@@ -505,7 +505,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分3.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分3Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分3.Left = gudt項目Data(intIndex).mintPosX
-                        lbl自由区分3Value.Left = lbl自由区分3.Left + lbl自由区分3.Width + 1
+                        lbl自由区分3Value.Left = lbl自由区分3.Left + lbl自由区分3.Width + C_Gap_X
                         lbl自由区分3Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl自由区分3.Visible = True
                         lbl自由区分3Value.Visible = True
@@ -518,7 +518,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分4.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分4Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分4.Left = gudt項目Data(intIndex).mintPosX
-                        lbl自由区分4Value.Left = lbl自由区分4.Left + lbl自由区分4.Width + 1
+                        lbl自由区分4Value.Left = lbl自由区分4.Left + lbl自由区分4.Width + C_Gap_X
                         lbl自由区分4Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl自由区分4.Visible = True
                         lbl自由区分4Value.Visible = True
@@ -531,7 +531,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分5.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分5Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分5.Left = gudt項目Data(intIndex).mintPosX
-                        lbl自由区分5Value.Left = lbl自由区分5.Left + lbl自由区分5.Width + 1
+                        lbl自由区分5Value.Left = lbl自由区分5.Left + lbl自由区分5.Width + C_Gap_X
                         lbl自由区分5Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl自由区分5.Visible = True
                         lbl自由区分5Value.Visible = True
@@ -544,7 +544,7 @@ Partial Public Class mFrmMT1005
                         lbl自由区分6.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分6Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl自由区分6.Left = gudt項目Data(intIndex).mintPosX
-                        lbl自由区分6Value.Left = lbl自由区分6.Left + lbl自由区分6.Width + 1
+                        lbl自由区分6Value.Left = lbl自由区分6.Left + lbl自由区分6.Width + C_Gap_X
                         lbl自由区分6Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl自由区分6.Visible = True
                         lbl自由区分6Value.Visible = True
@@ -573,7 +573,7 @@ Partial Public Class mFrmMT1005
                         lbl備考.Top = gudt項目Data(intIndex).mintPosY
                         lbl備考Value.Top = gudt項目Data(intIndex).mintPosY
                         lbl備考.Left = gudt項目Data(intIndex).mintPosX
-                        lbl備考Value.Left = lbl備考.Left + lbl備考.Width + 1
+                        lbl備考Value.Left = lbl備考.Left + lbl備考.Width + C_Gap_X
                         lbl備考Value.BackColor = gColﾃﾞｰﾀ背景色
                         lbl備考.Visible = True
                         lbl備考Value.Visible = True
@@ -603,7 +603,7 @@ Partial Public Class mFrmMT1005
             lblポイント.Top = gudt項目Data(intLoopCnt).mintPosY
             lblポイントValue.Top = gudt項目Data(intLoopCnt).mintPosY
             lblポイント.Left = gudt項目Data(intLoopCnt).mintPosX
-            lblポイントValue.Left = lblポイント.Left + lblポイント.Width + 1
+            lblポイントValue.Left = lblポイント.Left + lblポイント.Width + C_Gap_X
             lblポイントValue.BackColor = gColﾃﾞｰﾀ背景色
             lblポイント.Visible = True
             lblポイントValue.Visible = True
@@ -625,14 +625,14 @@ Partial Public Class mFrmMT1005
             lblカード番号.Top = gudt項目Data(intLoopCnt).mintPosY
             txtカード番号.Top = gudt項目Data(intLoopCnt).mintPosY
             lblカード番号.Left = gudt項目Data(intLoopCnt).mintPosX
-            txtカード番号.Left = gudt項目Data(intLoopCnt).mintPosX + lblカード番号.Width + 1
+            txtカード番号.Left = gudt項目Data(intLoopCnt).mintPosX + lblカード番号.Width + C_Gap_X
 
             lblカード番号.Visible = True
             txtカード番号.Visible = True
 
         End If
 
-        intLoopCnt = 1
+        intLoopCnt = C_チェック1
         If gudtチェックボックス項目Data(intLoopCnt).mintFlag = 1 Then
             Dim bln顧客検索1 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm1Flag
             Dim bln顧客検索2 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm2Flag
@@ -643,7 +643,7 @@ Partial Public Class mFrmMT1005
 
         End If
 
-        intLoopCnt = 2
+        intLoopCnt = C_チェック2
         If gudtチェックボックス項目Data(intLoopCnt).mintFlag = 1 Then
             Dim bln顧客検索1 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm1Flag
             Dim bln顧客検索2 = gudtチェックボックス項目Data(intLoopCnt).mblnchkNm2Flag
@@ -654,7 +654,7 @@ Partial Public Class mFrmMT1005
 
         End If
 
-        intLoopCnt = 1
+        intLoopCnt = C_ラジオ1
         If gudtラジオボックス項目Data(intLoopCnt).mintFlag = 1 Then
             Dim bln性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
             Dim bln性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag
@@ -665,7 +665,7 @@ Partial Public Class mFrmMT1005
 
         End If
 
-        intLoopCnt = 2
+        intLoopCnt = C_ラジオ2
         If gudtラジオボックス項目Data(intLoopCnt).mintFlag = 1 Then
             Dim bln性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
             Dim bln性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag
@@ -677,7 +677,7 @@ Partial Public Class mFrmMT1005
         End If
 
         If gudtラジオボックス項目Data.Length = 4 Then
-            intLoopCnt = 3
+            intLoopCnt = C_ラジオ3
             If gudtラジオボックス項目Data(intLoopCnt).mintFlag = 1 Then
                 Dim bln性別1 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm1Flag
                 Dim bln性別2 = gudtラジオボックス項目Data(intLoopCnt).mblnchkNm2Flag

@@ -376,11 +376,8 @@ Partial Public Class mFrmMT1005
     ''' <remarks></remarks>
     Private Sub subCommand_処理()
 
-        Dim intCnt4 As Integer
-
-        intCnt4 = 2
         ' Only item 2 is set, and only when its flag is 1.
-        With gudtラジオボックス項目Data(intCnt4)
+        With gudtラジオボックス項目Data(C_ラジオ2)
             If .mintFlag = 1 Then
                 ' A missing or empty first argument selects option 6, because an empty string
                 ' compares equal to Nothing.
