@@ -75,7 +75,6 @@ Partial Public Class mFrmMT1005
                               ) As String
 
         Dim strData As String = ""
-        Dim mintType As Integer
 
         '--------------
         strData = strData & glngKyaku & ","
@@ -130,11 +129,11 @@ Partial Public Class mFrmMT1005
 
             '集数ファイル
         ElseIf e = 17 Then
-            Dim Frm集計 As FrmMT1005_設定
+            Dim Frm設定 As FrmMT1005_設定
 
-            Frm集計 = New FrmMT1005_設定
-            Frm集計.ShowDialog()
-            Frm集計 = Nothing
+            Frm設定 = New FrmMT1005_設定
+            Frm設定.ShowDialog()
+            Frm設定 = Nothing
 
             CntFP.cntsubFP_Disp(1)
 
@@ -181,20 +180,20 @@ Partial Public Class mFrmMT1005
             ' The point history opens only for a customer number above zero. It is given today's
             ' system date and the last sale date and points of the first customer record.
             If Val(CType(txt顧客番号, TextBox).Text) > 0 Then
-                Dim frm生年選択 As New FrmMT1005_実績
-                frm生年選択.表示位置 = Me
-                frm生年選択.基準日 = gobjCommDB.mintSYSDATE
+                Dim frm実績 As New FrmMT1005_実績
+                frm実績.表示位置 = Me
+                frm実績.基準日 = gobjCommDB.mintSYSDATE
                 If gobjKmf.mudtKMF(0).mintUDATE = 0 Then
-                    frm生年選択.最終売上日 = 0
+                    frm実績.最終売上日 = 0
                 Else
-                    frm生年選択.最終売上日 = gobjKmf.mudtKMF(0).mintUDATE
+                    frm実績.最終売上日 = gobjKmf.mudtKMF(0).mintUDATE
                 End If
 
-                frm生年選択.最終ポイント = gobjKmf.mudtKMF(0).mintPOINT
-                frm生年選択.顧客番号 = CLng(CType(txt顧客番号, TextBox).Text)
+                frm実績.最終ポイント = gobjKmf.mudtKMF(0).mintPOINT
+                frm実績.顧客番号 = CLng(CType(txt顧客番号, TextBox).Text)
 
-                frm生年選択.ShowDialog()
-                frm生年選択 = Nothing
+                frm実績.ShowDialog()
+                frm実績 = Nothing
             End If
         ElseIf e = 11 Then '＊＊＊＊＊ 顧客検索 ＊＊＊＊＊
 
