@@ -97,51 +97,49 @@ Partial Public Class mFrmMT1005
 
         ' Slot 0 is the title line. Its mintHome is set here, before the title line is converted
         ' into slot 0.
-        gudt項目Data(0).mintHome = C_住所1
+        gudt項目Data(0).mintHome = 14
 
         strData = Split(mXml画面定義.Xmlタイトル, ",")
         sub各項目定義変換処理(strData, 0)
 
         strData = Split(mXml画面定義.Xml顧客番号, ",")
-        sub各項目定義変換処理(strData, 1)
+        sub各項目定義変換処理(strData, C_顧客番号)
 
         strData = Split(mXml画面定義.Xmlフリガナ, ",")
-        sub各項目定義変換処理(strData, 2)
+        sub各項目定義変換処理(strData, C_フリガナ)
 
         strData = Split(mXml画面定義.Xmlカナ検索, ",")
-        sub各項目定義変換処理(strData, 3)
+        sub各項目定義変換処理(strData, C_カナ検索)
 
         strData = Split(mXml画面定義.Xml期間, ",")
-        sub各項目定義変換処理(strData, 4)
+        sub各項目定義変換処理(strData, C_期間)
 
         strData = Split(mXml画面定義.Xmlグループ1, ",")
-        sub各項目定義変換処理(strData, 5)
+        sub各項目定義変換処理(strData, C_グループ1)
 
         strData = Split(mXml画面定義.Xml顧客名, ",")
-        sub各項目定義変換処理(strData, 6)
+        sub各項目定義変換処理(strData, C_顧客名)
 
         strData = Split(mXml画面定義.Xml生年月日, ",")
-        sub各項目定義変換処理(strData, 7)
+        sub各項目定義変換処理(strData, C_生年月日)
 
         strData = Split(mXml画面定義.Xml年齢, ",")
-        sub各項目定義変換処理(strData, 8)
+        sub各項目定義変換処理(strData, C_年齢)
 
         strData = Split(mXml画面定義.Xml電話番号, ",")
-        sub各項目定義変換処理(strData, 9)
+        sub各項目定義変換処理(strData, C_電話番号)
 
         strData = Split(mXml画面定義.Xml携帯番号, ",")
-        ' Literal slots 0-9, 12, 13, 16 and 17 sit among the C_ constants. A constant equal to one
-        ' of them would make two entries target the same gudt項目Data slot.
         sub各項目定義変換処理(strData, C_携帯番号)
 
         strData = Split(mXml画面定義.Xml住所, ",")
         sub各項目定義変換処理(strData, C_住所)
 
         strData = Split(mXml画面定義.Xml郵便番号, ",")
-        sub各項目定義変換処理(strData, 12)
+        sub各項目定義変換処理(strData, C_郵便番号)
 
         strData = Split(mXml画面定義.Xml性別, ",")
-        sub各項目定義変換処理(strData, 13)
+        sub各項目定義変換処理(strData, C_性別)
 
         strData = Split(mXml画面定義.Xml住所1, ",")
         sub各項目定義変換処理(strData, C_住所1)
@@ -150,10 +148,10 @@ Partial Public Class mFrmMT1005
         sub各項目定義変換処理(strData, C_住所2)
 
         strData = Split(mXml画面定義.Xml住所3, ",")
-        sub各項目定義変換処理(strData, 16)
+        sub各項目定義変換処理(strData, C_住所3)
 
         strData = Split(mXml画面定義.Xmlメール, ",")
-        sub各項目定義変換処理(strData, 17)
+        sub各項目定義変換処理(strData, C_メール)
 
         strData = Split(mXml画面定義.Xmlグループ2, ",")
         sub各項目定義変換処理(strData, C_グループ2)
@@ -425,7 +423,7 @@ Partial Public Class mFrmMT1005
         gudt帳票ヘッダー項目Data(intJ).mstrHeaderNm7 = strData(7)
         gudt帳票ヘッダー項目Data(intJ).mstrHeaderNm8 = strData(8)
         gudt帳票ヘッダー項目Data(intJ).mstrHeaderNm9 = strData(9)
-        ' strData is indexed with the same C_ constants as the item slots. Every index read here
+        ' Every index read here
         ' must be below the number of fields in the header line, or IndexOutOfRangeException is
         ' raised. The default header lines pad with trailing empty fields for this.
         gudt帳票ヘッダー項目Data(intJ).mstrHeaderNm10 = strData(10)
