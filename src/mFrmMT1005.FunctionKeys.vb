@@ -12,22 +12,12 @@ Partial Public Class mFrmMT1005
     ''' </summary>
     Private Function fncCSV_Write_Item() As Boolean
         Dim strOutData As String
-        Dim strDelimit As String
-        Dim intColCount As Integer '列数
         Dim intRowCount As Integer '行数
         Dim intLine As Integer '行数
         Dim blnReturn As Boolean
-        Dim ObjDataRow() As Object
-        Dim ObjData() As Object
         Dim drwData As DataRow
-        Dim strFileName As String
-        Dim m As Integer
 
-        intColCount = gdtb売上履歴.Columns.Count
         intLine = 0
-
-        ReDim ObjDataRow(0)
-        ReDim ObjData(0)
 
         ' The progress bar total is the row count, so the bar reaches its end on the last row.
         CntFP.mcntFPintPbar(0) = gdtb売上履歴.Rows.Count
@@ -43,8 +33,7 @@ Partial Public Class mFrmMT1005
             CntFP.cntsubFP_Disp(6)
 
             'レコードデータの作成
-            Dim strRecord As String = Nothing
-            strOutData = strRecord & fncSetData(drwData, intRowCount)
+            strOutData = fncSetData(drwData, intRowCount)
 
 
             If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, strOutData) = True Then
@@ -108,7 +97,7 @@ Partial Public Class mFrmMT1005
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
 
         Dim Frm As New mFrmRptPrint
-        Dim p_arg1 As New System.EventArgs
+        Dim objEventArgs As New System.EventArgs
 
         If e = 1 Then  '終了 ***********************************************************
             Me.Close()
@@ -124,7 +113,7 @@ Partial Public Class mFrmMT1005
             subHome_Key_Down(Me.ActiveControl.Tag)
 
         ElseIf e = 9 Then '９：カナ検索 ********************************************************
-            Call btnカナ検索_Click(Me.ActiveControl, p_arg1)
+            Call btnカナ検索_Click(Me.ActiveControl, objEventArgs)
 
 
             '集数ファイル
@@ -179,7 +168,7 @@ Partial Public Class mFrmMT1005
         ElseIf e = 10 Then '＊＊＊＊＊ ポイント実績 ＊＊＊＊＊
             ' The point history opens only for a customer number above zero. It is given today's
             ' system date and the last sale date and points of the first customer record.
-            If Val(CType(txt顧客番号, TextBox).Text) > 0 Then
+            If Val(txt顧客番号.Text) > 0 Then
                 Dim frm実績 As New FrmMT1005_実績
                 frm実績.表示位置 = Me
                 frm実績.基準日 = gobjCommDB.mintSYSDATE
@@ -190,7 +179,7 @@ Partial Public Class mFrmMT1005
                 End If
 
                 frm実績.最終ポイント = gobjKmf.mudtKMF(0).mintPOINT
-                frm実績.顧客番号 = CLng(CType(txt顧客番号, TextBox).Text)
+                frm実績.顧客番号 = CLng(txt顧客番号.Text)
 
                 frm実績.ShowDialog()
                 frm実績 = Nothing
@@ -217,7 +206,7 @@ Partial Public Class mFrmMT1005
 
         Dim Frm明細表示 As New FrmMT1005_明細
 
-        Frm明細表示.lbl顧客.Text = CType(txt顧客番号, TextBox).Text
+        Frm明細表示.lbl顧客.Text = txt顧客番号.Text
         Frm明細表示.lbl顧客名Value.Text = lbl顧客名Value.Text
         Frm明細表示.明細 = gFrmモニタ.gdtbOutTableM
         Frm明細表示.ShowDialog()
@@ -383,8 +372,6 @@ Partial Public Class mFrmMT1005
     Private Sub subGetTenpoNM()
         Dim m_key(0) As DataColumn
 
-        Dim strPRG_Name As String = Nothing
-
         m_key(0) = gdtbTenpo.Columns.Add("CD", GetType(System.Int32))
         gdtbTenpo.PrimaryKey = m_key
 
@@ -401,8 +388,6 @@ Partial Public Class mFrmMT1005
     Private Sub subGetTantoNM()
         Dim m_key(0) As DataColumn
 
-        Dim strPRG_Name As String = Nothing
-
         m_key(0) = gdtbTanto.Columns.Add("CD", GetType(System.Int64))
         gdtbTanto.PrimaryKey = m_key
 
@@ -418,8 +403,6 @@ Partial Public Class mFrmMT1005
 
     Private Sub subGetDKubnNM()
         Dim m_key(0) As DataColumn
-
-        Dim strPRG_Name As String = Nothing
 
         m_key(0) = gdtbDKubn.Columns.Add("CD", GetType(System.Int64))
         gdtbDKubn.PrimaryKey = m_key
@@ -450,8 +433,6 @@ Partial Public Class mFrmMT1005
     Private Sub subGetBumonNM()
         Dim m_key(0) As DataColumn
 
-        Dim strPRG_Name As String = Nothing
-
         m_key(0) = gdtbBumon.Columns.Add("CD", GetType(System.Int32))
         gdtbBumon.PrimaryKey = m_key
 
@@ -467,8 +448,6 @@ Partial Public Class mFrmMT1005
     Private Sub subGetMakerNM()
         Dim m_key(0) As DataColumn
 
-        Dim strPRG_Name As String = Nothing
-
         m_key(0) = gdtbMaker.Columns.Add("CD", GetType(System.Int32))
         gdtbMaker.PrimaryKey = m_key
 
@@ -483,8 +462,6 @@ Partial Public Class mFrmMT1005
 
     Private Sub subGetcolorNM()
         Dim m_key(0) As DataColumn
-
-        Dim strPRG_Name As String = Nothing
 
         m_key(0) = gdtbColor.Columns.Add("CD", GetType(System.Int32))
         gdtbColor.PrimaryKey = m_key
@@ -502,8 +479,6 @@ Partial Public Class mFrmMT1005
 
     Private Sub subGetSizeNM()
         Dim m_key(0) As DataColumn
-
-        Dim strPRG_Name As String = Nothing
 
         m_key(0) = gdtbSize.Columns.Add("CD", GetType(System.Int32))
         gdtbSize.PrimaryKey = m_key
@@ -583,13 +558,13 @@ Partial Public Class mFrmMT1005
     ''' </summary>
     Public Function fncGetTantoNm(ByVal intCd As Integer) As String
 
-        Dim strValues(0) As Object
+        Dim key(0) As Object
         Dim drwInDataRow As DataRow
 
         fncGetTantoNm = vbNullString
 
-        strValues(0) = intCd
-        drwInDataRow = gdtbTanto.Rows.Find(strValues)
+        key(0) = intCd
+        drwInDataRow = gdtbTanto.Rows.Find(key)
 
         If drwInDataRow Is Nothing Then
             Exit Function
@@ -600,13 +575,13 @@ Partial Public Class mFrmMT1005
     End Function
     Public Function fncGetTenpoNm(ByVal intCd As Integer) As String
 
-        Dim strValues(0) As Object
+        Dim key(0) As Object
         Dim drwInDataRow As DataRow
 
         fncGetTenpoNm = vbNullString
 
-        strValues(0) = intCd
-        drwInDataRow = gdtbTenpo.Rows.Find(strValues)
+        key(0) = intCd
+        drwInDataRow = gdtbTenpo.Rows.Find(key)
 
         If drwInDataRow Is Nothing Then
             Exit Function
@@ -617,7 +592,6 @@ Partial Public Class mFrmMT1005
     End Function
 
     Private Sub sub売上履歴Columns作成()
-        Dim m As Integer
 
         ' Reset drops the old columns and key, so the table can be rebuilt on every call.
         gdtb売上履歴.Reset()

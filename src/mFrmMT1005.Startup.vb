@@ -49,8 +49,6 @@ Partial Public Class mFrmMT1005
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub mFrmMT1005_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim key(0) As DataColumn
-
         '起動ディレクトリ名取得
         gstrVER = "Ver " & Me.ProductVersion
         gstrAPL_PATH = Application.StartupPath
