@@ -92,7 +92,7 @@ Partial Public Class mFrmMT1005
     Private Const C_F担当 As Integer = 13
     Private Const C_F設定 As Integer = 17
     ''' <summary>
-    ''' Item numbers 1 to 82 and 91 each name one screen item. They reuse values from the
+    ''' Item numbers 1 to 82 each name one screen item. They reuse values from the
     ''' function key group (12 is both C_F実行 and C_郵便番号), so only compare a value with constants
     ''' from its own group.
     ''' </summary>
@@ -192,7 +192,6 @@ Partial Public Class mFrmMT1005
     '76417 add start---------------------------------
     Public Const C_カード番号 As Integer = 82
     '76417 add end-----------------------------------
-    Private Const C_担当者変更 As Integer = 91
 
 
     ''' <summary>
